@@ -1,0 +1,67 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewTextBoxColumn83 As DataGridViewTextBoxColumn
+    Friend WithEvents licPbxMac As System.Windows.Forms.TextBox
+    Friend WithEvents licLabPbxMac As System.Windows.Forms.Label
+    Friend WithEvents licAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents licLabAddress2 As System.Windows.Forms.Label
+    Friend WithEvents licPostalcode As System.Windows.Forms.TextBox
+    Friend WithEvents licProvince As System.Windows.Forms.TextBox
+    Friend WithEvents licLabState As System.Windows.Forms.Label
+    Friend WithEvents licLabPostcode As System.Windows.Forms.Label
+    Friend WithEvents licTown As System.Windows.Forms.TextBox
+    Friend WithEvents licLabTown As System.Windows.Forms.Label
+    Friend WithEvents advPnlPanasonic As System.Windows.Forms.Panel
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents advAAMode As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlTapiOptions As Panel
+    Friend WithEvents Label208 As Label
+    Friend WithEvents Label210 As Label
+    Friend WithEvents Label211 As Label
+    Friend WithEvents Label212 As Label
+    Friend WithEvents tapButtons As TableLayoutPanel
+    Friend WithEvents tapSave As Button
+    Friend WithEvents tapCancel As Button
+    Friend WithEvents tapMode2 As RadioButton
+    Friend WithEvents tapMode1 As RadioButton
+    Friend WithEvents pnlTapiOptions2 As Panel
+    Friend WithEvents tapRepresentTransfer As CheckBox
+    Friend WithEvents tapNumberName As CheckBox
+    Friend WithEvents pnlRegion As Panel
+    Friend WithEvents pnlParks As Panel
+    Friend WithEvents Label49 As Label
+    Friend WithEvents Label52 As Label
+    Friend WithEvents tsDevice_DP As ctlToolbar
+    Friend WithEvents grdDevice_DP As ctlMonitorGrid
+    Friend WithEvents DataGridViewTextBoxColumn84 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn85 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn86 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn87 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn88 As DataGridViewTextBoxColumn
+    Friend WithEvents siteTenantId As ComboBox
+    Friend WithEvents lcmbTenant As Label
+    Friend WithEvents btnSupport As Button
+
+    Friend WithEvents DataGridViewTextBoxColumn25 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As DataGridViewTextBoxColumn
+    Friend WithEvents colLicenseUsed As DataGridViewTextBoxColumn
+    Friend WithEvents Column16 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewButtonColumn1 As DataGridViewImageColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents colUserId As DataGridViewTextBoxColumn
+    Friend WithEvents colHandset As DataGridViewTextBoxColumn
+    Friend WithEvents Column21 As DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As DataGridViewTextBoxColumn
+    Friend WithEvents Label43 As Label
+    Friend WithEvents advDomain As TextBox
+    Friend WithEvents pnlPartner As Panel
+    Friend WithEvents Label209 As Label
+    Friend WithEvents parLog As ListBox
+    Public WithEvents Label217 As Label
+    Friend WithEvents Label218 As Label
+    Friend WithEvents Label219 As Label
+    Friend WithEvents parStatus As TextBox
+End Class
