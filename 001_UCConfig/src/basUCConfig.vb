@@ -17,7 +17,7 @@ Module basUCConfig
     Public gProductName As String = "Go Connect - Configuration"
     Public gServer As String = "127.0.0.1"
 
-    Public gLocConn As New OleDb.OleDbConnection
+    Public gLocConn As OleDb.OleDbConnection
     Public gDefaultCountry As String = ""
     Public gDefaultLanguage As String = ""
     Public gDepartments As Entities

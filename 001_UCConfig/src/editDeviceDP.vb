@@ -44,7 +44,7 @@ out:
                 oRestriction.ToStringName = "Name"
                 cmbTenantId.Items.Add(oRestriction)
             Next
-            If Me.m_Entity.Value("TenantId") <> "*" Then Me.SetComboId(Me.cmbTenantId, Me.m_Entity.Value("TenantId"))
+            If Me.m_Entity.Value("TenantId") <> "*" Then SetComboId(Me.cmbTenantId, Me.m_Entity.Value("TenantId"))
 
             lcmbTenant.Visible = True
             cmbTenantId.Visible = True

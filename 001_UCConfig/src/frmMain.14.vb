@@ -46,7 +46,7 @@ ExitHere:
         Continue For
       End If
 
-      If Right(cLabel.Text, Len(sLocal)) = sLocal Then
+      If Strings.Right(cLabel.Text, Len(sLocal)) = sLocal Then
         Continue For
       End If
 

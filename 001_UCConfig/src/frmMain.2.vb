@@ -191,7 +191,7 @@ L1:
             uPanel.Pic.Image = My.Resources.Enterprise24
             uPanel.Add("TapiOptions", "Options")
 
-            DrawPage("TAPIOPTIONS")
+            DrawPage("TAPIOPTIONS", "")
 
             lSite.Text = QT("Location")
 
@@ -482,7 +482,7 @@ L1:
             uPanel.BringToFront()
         End If
 
-        grdPolicy.Initialize("Policy")
+        grdPolicy.Initialize("Policy", "")
 
         ' DemoPbx defaults to on, so "(None)" and "Demonstration" come before any system list.
         If IsTrue(libBranding.GetBrandingText("DemoPbx", "1")) Then

@@ -288,11 +288,11 @@ Err_:
                 Dim sExplain As String = ""
                 ' The first character of DialingRule governs calls within the same area code. The
                 ' second character governs the adjacent overlay codes.
-                If Left(oLocation.DialingRule, 1) = "7" Then
+                If Strings.Left(oLocation.DialingRule, 1) = "7" Then
                     sExplain = QT("Calls to numbers within this area code will be dialed without the area code.")
-                ElseIf Left(oLocation.DialingRule, 1) = "D" Then
+                ElseIf Strings.Left(oLocation.DialingRule, 1) = "D" Then
                     sExplain = QT("Calls to numbers within this area code will be dialed with the area code but without the leading 1.")
-                ElseIf Left(oLocation.DialingRule, 1) = "X" Then
+                ElseIf Strings.Left(oLocation.DialingRule, 1) = "X" Then
                     sExplain = QT("Calls will be dialed as full national numbers except numbers that begin with entries in the 'Local numbers' box. These will be dialed as a seven digit number.") & " " & QT("For example, to make calls to <1> as local then enter <2>. You can seperate with commas.", False, "[" & oLocation.Code & "] 123 xxxx", oLocation.Code & "123")
                 End If
                 sExplain = sExplain & " "

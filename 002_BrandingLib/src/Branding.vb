@@ -152,8 +152,8 @@ Public Class Branding
     Private Function DecryptFile(ByVal resfile As String) As IO.Stream
         Try
             Dim provider As New Security.Cryptography.DESCryptoServiceProvider
-            provider.Key = Text.ASCIIEncoding.ASCII.GetBytes(sKey)
-            provider.IV = Text.ASCIIEncoding.ASCII.GetBytes(sKey)
+            provider.Key = System.Text.ASCIIEncoding.ASCII.GetBytes(sKey)
+            provider.IV = System.Text.ASCIIEncoding.ASCII.GetBytes(sKey)
 
             Dim fStream As New IO.FileStream(resfile, IO.FileMode.Open, IO.FileAccess.Read)
             Dim decryptor As Security.Cryptography.ICryptoTransform = provider.CreateDecryptor

@@ -470,4 +470,85 @@ Namespace GalnotecReg
         End Property
     End Class
     
+    '''<remarks/>
+    Public Delegate Sub CreateSerialCompletedEventHandler(ByVal sender As Object, ByVal e As CreateSerialCompletedEventArgs)
+    
+    '''<remarks/>
+    Public Delegate Sub CreateSerial1CompletedEventHandler(ByVal sender As Object, ByVal e As CreateSerial1CompletedEventArgs)
+    
+    '''<remarks/>
+    Public Delegate Sub RegisterUCCompletedEventHandler(ByVal sender As Object, ByVal e As RegisterUCCompletedEventArgs)
+    
+    '''<remarks/>
+    Public Delegate Sub RegisterUC1CompletedEventHandler(ByVal sender As Object, ByVal e As RegisterUC1CompletedEventArgs)
+    
+    '''<remarks/>
+    Public Delegate Sub RegisterUC2CompletedEventHandler(ByVal sender As Object, ByVal e As RegisterUC2CompletedEventArgs)
+    
+    '''<remarks/>
+    Public Delegate Sub RegisterUC3CompletedEventHandler(ByVal sender As Object, ByVal e As RegisterUC3CompletedEventArgs)
+    
+    '''<remarks/>
+    Public Delegate Sub RegisterCompletedEventHandler(ByVal sender As Object, ByVal e As RegisterCompletedEventArgs)
+    
+    '''<remarks/>
+    Public Class RegisterUC2CompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As String()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),String())
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    Public Class RegisterUC3CompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As String()
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),String())
+            End Get
+        End Property
+    End Class
+    
+    '''<remarks/>
+    Public Class RegisterCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Private results() As Object
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+        
+        '''<remarks/>
+        Public ReadOnly Property Result() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),String)
+            End Get
+        End Property
+    End Class
+    
 End Namespace

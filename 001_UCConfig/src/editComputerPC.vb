@@ -1,0 +1,2 @@
+Public Class editComputerPC
+End Class

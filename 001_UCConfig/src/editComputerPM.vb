@@ -1,0 +1,2 @@
+Public Class editComputerPM
+End Class

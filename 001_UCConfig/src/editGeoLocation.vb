@@ -1,0 +1,2 @@
+Public Class editGeoLocation
+End Class

@@ -1,0 +1,2 @@
+Public Class editGroup
+End Class

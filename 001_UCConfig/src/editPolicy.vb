@@ -1,0 +1,2 @@
+Public Class editPolicy
+End Class

@@ -1,0 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class editRule
+    Inherits UCConfig.frmEdit
+End Class

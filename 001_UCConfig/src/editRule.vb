@@ -1,0 +1,2 @@
+Public Class editRule
+End Class
