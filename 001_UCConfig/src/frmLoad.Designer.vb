@@ -33,7 +33,7 @@ Partial Class frmLoad
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmLoad))
         Me.btnClose = New System.Windows.Forms.Button()
         Me.Progress = New System.Windows.Forms.ProgressBar()
-        Me.serviceUC = New System.ServiceProcess.ServiceController()
+        Me.serviceUC = New System.ServiceProcess.ServiceController("UcServer")
         Me.btnStart = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.pnlStandard = New System.Windows.Forms.Panel()
@@ -70,7 +70,6 @@ Partial Class frmLoad
         '
         'serviceUC
         '
-        Me.serviceUC.ServiceName = "UcServer"
         '
         'btnStart
         '

@@ -1,4 +1,4 @@
-' Stand-in for the maker's UI library UCClientUI (skeleton: signatures only).
+' Stand-in for the maker's UI library UCClientUI: the UCClientUi module, Translation, Help and the call-list controls.
 Public Class CallList
     Inherits UserControl
     Public Event Updated As EventHandler
