@@ -394,6 +394,7 @@ L1:
             uPanel.Pic.Image = My.Resources.Services24
 
             If Not bHas And InStr(libBranding.GetBrandingText("ConfigLicences", ""), "DIRECTORY", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("AD", "Active Directory")
+            If Not bHas And InStr(libBranding.GetBrandingText("ConfigLicences", ""), "DIRECTORY", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("AD2", "Active Directory compare")
             If Not bHas And InStr(libBranding.GetBrandingText("ConfigLicences", ""), "CALENDAR", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("Calendar", "Calendar integration")
             If Not bHas And InStr(libBranding.GetBrandingText("ConfigLicences", ""), "FED", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("Federation", "Federation")
 
@@ -424,6 +425,7 @@ L1:
             uPanel.Pic.Image = My.Resources.Services24
 
             If Not bHas And InStr(libBranding.GetBrandingText("ConfigLicences", ""), "DIRECTORY", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("AD", "Active Directory")
+            If Not bHas And InStr(libBranding.GetBrandingText("ConfigLicences", ""), "DIRECTORY", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("AD2", "Active Directory compare")
             If Not bHas And InStr(libBranding.GetBrandingText("ConfigLicences", ""), "CALENDAR", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("Calendar", "Calendar integration")
             If Not bHas And InStr(libBranding.GetBrandingText("ConfigLicences", ""), "FED", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("Federation", "Federation")
             If InStr(libBranding.GetBrandingText("ConfigLicences", ""), "MATCHING", CompareMethod.Text) > 0 Or gBeta Then uPanel.Add("Matching", "Call matching")
