@@ -261,6 +261,7 @@ L1:
             uPanel.Add("User", "Users")
             If gShowTenants And gTenantId = "*" Then uPanel.Add("Tenant", "Tenants")
             uPanel.Add("Policy", "Security policies")
+            uPanel.Add("Group", "Groups")
 
             NavPanel.Controls.Add(uPanel)
             uPanel.BringToFront()
@@ -277,6 +278,7 @@ L1:
             uPanel.Add("User", "Users")
             If gShowTenants And gTenantId = "*" Then uPanel.Add("Tenant", "Tenants")
             uPanel.Add("Policy", "Security policies")
+            uPanel.Add("Group", "Groups")
 
             NavPanel.Controls.Add(uPanel)
             uPanel.BringToFront()
