@@ -452,18 +452,99 @@ Public Class dbResult
     End Function
 End Class
 Public Class PropertySpec
-    Public Sub New(sName As String, oType As Type, sCategory As String, sDescription As String)
-    End Sub
+    Public ReadOnly Property Name As String
+    Public ReadOnly Property Type As Type
+    Public ReadOnly Property Category As String
+    Public ReadOnly Property Description As String
     Public Property EditorTypeName As String
+    Public Sub New(sName As String, oType As Type, sCategory As String, sDescription As String)
+        Name = sName : Type = If(oType, GetType(String)) : Category = sCategory : Description = sDescription
+    End Sub
 End Class
 Public Class PropertySpecEventArgs
     Inherits EventArgs
     Public ReadOnly Property [Property] As PropertySpec
     Public Property Value As Object
+    Public Sub New(oSpec As PropertySpec, oValue As Object)
+        [Property] = oSpec : Value = oValue
+    End Sub
 End Class
+' A PropertyGrid object showing one row per PropertySpec; reading and writing a row raise GetValue and SetValue.
 Public Class PropertyBag
+    Implements ComponentModel.ICustomTypeDescriptor
     Public Event GetValue(sender As Object, e As PropertySpecEventArgs)
     Public Event SetValue(sender As Object, e As PropertySpecEventArgs)
     Public ReadOnly Property Properties As New List(Of PropertySpec)
-End Class
+    Private Sub Raise(bGet As Boolean, e As PropertySpecEventArgs)
+        If bGet Then RaiseEvent GetValue(Me, e) Else RaiseEvent SetValue(Me, e)
+    End Sub
 
+    Private Class SpecDescriptor
+        Inherits ComponentModel.PropertyDescriptor
+        Private ReadOnly m_Bag As PropertyBag, m_Spec As PropertySpec
+        Public Sub New(oBag As PropertyBag, oSpec As PropertySpec)
+            MyBase.New(oSpec.Name, {New ComponentModel.CategoryAttribute(oSpec.Category), New ComponentModel.DescriptionAttribute(oSpec.Description)})
+            m_Bag = oBag : m_Spec = oSpec
+        End Sub
+        Public Overrides ReadOnly Property ComponentType As Type = GetType(PropertyBag)
+        Public Overrides ReadOnly Property IsReadOnly As Boolean = False
+        Public Overrides ReadOnly Property PropertyType As Type
+            Get
+                Return m_Spec.Type
+            End Get
+        End Property
+        Public Overrides Function CanResetValue(component As Object) As Boolean
+            Return False
+        End Function
+        Public Overrides Sub ResetValue(component As Object)
+        End Sub
+        Public Overrides Function ShouldSerializeValue(component As Object) As Boolean
+            Return False
+        End Function
+        Public Overrides Function GetValue(component As Object) As Object
+            Dim e As New PropertySpecEventArgs(m_Spec, Nothing)
+            m_Bag.Raise(True, e)
+            Return e.Value
+        End Function
+        Public Overrides Sub SetValue(component As Object, value As Object)
+            m_Bag.Raise(False, New PropertySpecEventArgs(m_Spec, value))
+        End Sub
+    End Class
+
+    Public Function GetProperties(attributes() As Attribute) As ComponentModel.PropertyDescriptorCollection Implements ComponentModel.ICustomTypeDescriptor.GetProperties
+        Return New ComponentModel.PropertyDescriptorCollection(Properties.Select(Function(p) New SpecDescriptor(Me, p)).ToArray)
+    End Function
+    Public Function GetProperties() As ComponentModel.PropertyDescriptorCollection Implements ComponentModel.ICustomTypeDescriptor.GetProperties
+        Return GetProperties(Nothing)
+    End Function
+    Public Function GetAttributes() As ComponentModel.AttributeCollection Implements ComponentModel.ICustomTypeDescriptor.GetAttributes
+        Return ComponentModel.TypeDescriptor.GetAttributes(Me, True)
+    End Function
+    Public Function GetClassName() As String Implements ComponentModel.ICustomTypeDescriptor.GetClassName
+        Return ComponentModel.TypeDescriptor.GetClassName(Me, True)
+    End Function
+    Public Function GetComponentName() As String Implements ComponentModel.ICustomTypeDescriptor.GetComponentName
+        Return ComponentModel.TypeDescriptor.GetComponentName(Me, True)
+    End Function
+    Public Function GetConverter() As ComponentModel.TypeConverter Implements ComponentModel.ICustomTypeDescriptor.GetConverter
+        Return ComponentModel.TypeDescriptor.GetConverter(Me, True)
+    End Function
+    Public Function GetDefaultEvent() As ComponentModel.EventDescriptor Implements ComponentModel.ICustomTypeDescriptor.GetDefaultEvent
+        Return ComponentModel.TypeDescriptor.GetDefaultEvent(Me, True)
+    End Function
+    Public Function GetDefaultProperty() As ComponentModel.PropertyDescriptor Implements ComponentModel.ICustomTypeDescriptor.GetDefaultProperty
+        Return Nothing
+    End Function
+    Public Function GetEditor(editorBaseType As Type) As Object Implements ComponentModel.ICustomTypeDescriptor.GetEditor
+        Return ComponentModel.TypeDescriptor.GetEditor(Me, editorBaseType, True)
+    End Function
+    Public Function GetEvents(attributes() As Attribute) As ComponentModel.EventDescriptorCollection Implements ComponentModel.ICustomTypeDescriptor.GetEvents
+        Return ComponentModel.TypeDescriptor.GetEvents(Me, attributes, True)
+    End Function
+    Public Function GetEvents() As ComponentModel.EventDescriptorCollection Implements ComponentModel.ICustomTypeDescriptor.GetEvents
+        Return ComponentModel.TypeDescriptor.GetEvents(Me, True)
+    End Function
+    Public Function GetPropertyOwner(pd As ComponentModel.PropertyDescriptor) As Object Implements ComponentModel.ICustomTypeDescriptor.GetPropertyOwner
+        Return Me
+    End Function
+End Class
