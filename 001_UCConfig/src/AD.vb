@@ -398,7 +398,7 @@ L0:
         If InStr(sName, ",") Then
             ' Surname, Firstname [Initials]
             sLast = Trim(Left(sName, InStr(sName, ",") - 1))
-            sFirst = Mid(sName, InStr(sName, ",") + 1)
+            sFirst = Trim(Mid(sName, InStr(sName, ",") + 1))
             sFirst = Trim(Left(sFirst, InStr(sFirst & " ", " ") - 1))
             Return Trim(sFirst & " " & sLast)
         End If

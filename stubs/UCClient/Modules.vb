@@ -40,7 +40,7 @@ Public Module UCDatabase
                 Next
                 Return If(iLen > 0, sBest, s)
             Case "AVAILABILITY"
-                Return Proper(Trim(Text.RegularExpressions.Regex.Replace(Replace(s, "_", " "), "([a-z])([A-Z])", "$1 $2")), False)
+                Return Proper(Trim(Text.RegularExpressions.Regex.Replace(s.Replace("_", " "), "([a-z])([A-Z])", "$1 $2")), False)
         End Select
         Return s
     End Function
