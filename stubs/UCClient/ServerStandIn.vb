@@ -1,0 +1,358 @@
+' Stand-in for the maker's UC server: an in-process store answering the Session, its rows kept by type in one XML data file.
+Imports System.IO
+Imports System.Xml
+
+Friend Module ServerStandIn
+    Private ReadOnly mLock As New Object
+    Private mDoc As XmlDocument, mPath As String = "", mStamp As Date
+    Private ReadOnly mSessions As New List(Of Session)
+    Private ReadOnly mLists As New List(Of Watch)
+    Private ReadOnly mMonitors As New List(Of Watch)
+
+    ' A live list (List set) or a monitor (MonitorId set) of one session.
+    Private Class Watch
+        Public Session As Session, Type As String, Filter As dbFilter, Fields As dbFields, Events As dbEvents
+        Public List As Entities, MonitorId As String
+        Public ReadOnly Ids As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+    End Class
+
+    ' The data file: UCSERVER_DATA, else UCServer.xml in the program folder.
+    Friend Function DataPath() As String
+        Dim s As String = Environment.GetEnvironmentVariable("UCSERVER_DATA")
+        Return If(String.IsNullOrEmpty(s), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UCServer.xml"), s)
+    End Function
+
+    ' Reads the data file when it is another one or changed since it was read or written.
+    Private Sub Load()
+        Dim sPath As String = DataPath()
+        Dim dStamp As Date = If(File.Exists(sPath), File.GetLastWriteTimeUtc(sPath), Date.MinValue)
+        If mDoc IsNot Nothing AndAlso sPath = mPath AndAlso dStamp = mStamp Then Exit Sub
+        mDoc = New XmlDocument
+        If File.Exists(sPath) Then mDoc.Load(sPath) Else mDoc.LoadXml("<UCServer/>")
+        mPath = sPath
+        mStamp = dStamp
+        mLists.Clear()
+        mMonitors.Clear()
+        For Each x In Rows("SESSION")
+            x.ParentNode.RemoveChild(x)
+        Next
+        For Each s In mSessions
+            s.RowId = ""
+        Next
+        mSessions.Clear()
+    End Sub
+
+    Private Sub Save()
+        mDoc.Save(mPath)
+        mStamp = File.GetLastWriteTimeUtc(mPath)
+    End Sub
+
+    Private Function Rows(sType As String) As List(Of XmlElement)
+        Dim sName As String = XmlConvert.EncodeLocalName(sType)
+        Return dbPacket.Elements(mDoc.DocumentElement).Where(Function(x) String.Equals(x.LocalName, sName, StringComparison.OrdinalIgnoreCase)).ToList
+    End Function
+
+    Private Function Find(sType As String, xFilter As dbFilter) As List(Of XmlElement)
+        Return Rows(sType).Where(Function(x) xFilter Is Nothing OrElse xFilter.Matches(New dbPacket(x))).ToList
+    End Function
+
+    ' A copy of the row with the fields asked for (All: every field); a field "A\B" the row lacks is B of the A row named by its AId.
+    Private Function Shape(x As XmlElement, xFields As dbFields) As dbPacket
+        Dim p As dbPacket = New dbPacket(x).Clone
+        If xFields Is Nothing OrElse xFields.Items.Count = 0 Then Return p
+        Dim r As dbPacket = p
+        If Not xFields.Has("All") Then
+            r = New dbPacket(p.Name)
+            r.Id = p.Id
+            For Each s In xFields.Items.Where(Function(f) p.HasValue(f))
+                r.SubPacket(s, True) = p.SubPacket(s)
+            Next
+        End If
+        For Each s In xFields.Items.Where(Function(f) InStr(f, "\") > 0 AndAlso Not p.HasValue(f))
+            Dim sJoin As String = Split(s, "\")(0), sRef As String = CStr(p.Value(sJoin & "Id", ""))
+            Dim xRef = If(sRef = "", Nothing, Find(sJoin, New dbFilter("Id", sRef)).FirstOrDefault)
+            If xRef IsNot Nothing Then r.Value(s, True) = New dbPacket(xRef).Value(Mid(s, Len(sJoin) + 2), "")
+        Next
+        Return r
+    End Function
+
+    Private Function Result(xRows As IEnumerable(Of dbPacket)) As dbResult
+        Dim r As New dbResult("SUCCESS")
+        For Each p In xRows
+            r.Entities.Add(p)
+        Next
+        Return r
+    End Function
+
+    Friend Function Failure(sCode As String, sText As String) As dbResult
+        Return New dbResult("FAILURE", sCode, sText)
+    End Function
+
+    ' Tells the live lists and monitors that a row was added, changed (sChanges: the field names) or removed.
+    Private Sub Changed(sType As String, x As XmlElement, sChanges As String, bGone As Boolean)
+        Dim p As New dbPacket(x)
+        For Each w In mLists.ToList
+            If w.List.IsDisposed Then mLists.Remove(w)
+            If w.List.IsDisposed OrElse Not String.Equals(w.Type, sType, StringComparison.OrdinalIgnoreCase) Then Continue For
+            Dim bMatch As Boolean = Not bGone AndAlso (w.Filter Is Nothing OrElse w.Filter.Matches(p))
+            If bMatch AndAlso w.Ids.Contains(p.Id) Then
+                w.List.Update(Shape(x, w.Fields), sChanges)
+            ElseIf bMatch Then
+                w.Ids.Add(p.Id)
+                w.List.Add(Shape(x, w.Fields))
+            ElseIf w.Ids.Remove(p.Id) Then
+                w.List.Remove(p.Id)
+            End If
+        Next
+        If bGone Then Exit Sub
+        For Each w In mMonitors.ToList
+            If Not String.Equals(w.Type, sType, StringComparison.OrdinalIgnoreCase) OrElse Not (w.Filter Is Nothing OrElse w.Filter.Matches(p)) Then Continue For
+            If Not Split(sChanges, ",").Any(Function(c) w.Events Is Nothing OrElse w.Events.Items.Count = 0 OrElse w.Events.Has(c)) Then Continue For
+            Dim xEvent As New dbPacket(sType)
+            xEvent.Id = p.Id
+            xEvent.SubPacket("Values", True) = Shape(x, w.Fields)
+            w.Session.RaiseMonitor(w.MonitorId, "UPDATED", xEvent)
+        Next
+    End Sub
+
+    ' Writes each top-level value of xValues into the row (a sub-tree replaces the field's sub-tree); gives the changed names.
+    Private Function Apply(x As XmlElement, xValues As dbPacket, bKeepId As Boolean) As String
+        Dim l As New List(Of String)
+        For Each v In dbPacket.Elements(xValues.XmlElement)
+            Dim sName As String = XmlConvert.DecodeName(v.LocalName)
+            If bKeepId AndAlso String.Equals(sName, "Id", StringComparison.OrdinalIgnoreCase) Then Continue For
+            Dim xOld As XmlElement = New dbPacket(x).XmlElement(sName)
+            If xOld IsNot Nothing AndAlso xOld.InnerXml = v.InnerXml Then Continue For
+            Dim xNew As XmlNode = mDoc.ImportNode(v, True)
+            If xOld Is Nothing Then x.AppendChild(xNew) Else x.ReplaceChild(xNew, xOld)
+            l.Add(sName)
+        Next
+        Return Join(l.ToArray, ",")
+    End Function
+
+    Private Function NewRow(sType As String, xValues As dbPacket) As XmlElement
+        Dim x As XmlElement = mDoc.CreateElement(XmlConvert.EncodeLocalName(UCase(sType)))
+        mDoc.DocumentElement.AppendChild(x)
+        Dim p As New dbPacket(x)
+        If Len(CStr(xValues.Value("Id", ""))) = 0 Then p.Id = Guid.NewGuid.ToString
+        Apply(x, xValues, Len(p.Id) > 0)
+        Return x
+    End Function
+
+    Friend Function Connect(s As Session, sServer As String, sProduct As String) As dbResult
+        SyncLock mLock
+            Load()
+            If mSessions.Contains(s) Then Disconnect(s)
+            Dim xValues As New dbPacket("Values")
+            xValues("Start") = Now.ToString("yyyy-MM-dd HH:mm:ss")
+            xValues("Host") = Environment.MachineName
+            xValues("User\Name") = Environment.UserName
+            xValues("Application") = sProduct
+            xValues("Transport") = If(Len(sServer) = 0, "Local", "TCP " & sServer)
+            Dim x As XmlElement = NewRow("SESSION", xValues)
+            s.RowId = New dbPacket(x).Id
+            s.TenantId = ""
+            mSessions.Add(s)
+            Save()
+            Changed("SESSION", x, "", False)
+            Return Result({Shape(x, Nothing)})
+        End SyncLock
+    End Function
+
+    ' Ends the session: its row, live lists and monitors go.
+    Friend Sub Disconnect(s As Session)
+        SyncLock mLock
+            If Not mSessions.Remove(s) Then Exit Sub
+            mLists.RemoveAll(Function(w) w.Session Is s)
+            mMonitors.RemoveAll(Function(w) w.Session Is s)
+            For Each x In Find("SESSION", New dbFilter("Id", s.RowId))
+                x.ParentNode.RemoveChild(x)
+                Save()
+                Changed("SESSION", x, "", True)
+            Next
+            s.RowId = ""
+        End SyncLock
+    End Sub
+
+    Friend Function Read(sType As String, xFilter As dbFilter, xFields As dbFields, xSorts As dbSorts, xOptions As dbOptions) As dbResult
+        SyncLock mLock
+            Dim l As List(Of dbPacket) = Find(sType, xFilter).Select(Function(x) Shape(x, xFields)).ToList
+            If xOptions IsNot Nothing AndAlso xOptions.Has("MergeValues") AndAlso l.Count > 1 Then
+                ' The first row becomes the merge of all: a field whose value differs between the rows is left empty.
+                Dim xMerged As dbPacket = l(0).Clone
+                For Each v In dbPacket.Elements(xMerged.XmlElement)
+                    Dim sName As String = XmlConvert.DecodeName(v.LocalName)
+                    If l.Any(Function(p) p.XmlElement(sName) Is Nothing OrElse p.XmlElement(sName).InnerXml <> v.InnerXml) Then v.InnerXml = ""
+                Next
+                l(0) = xMerged
+            End If
+            Dim r As dbResult = Result(l)
+            If xSorts IsNot Nothing Then
+                For i As Integer = xSorts.Items.Count - 1 To 0 Step -1
+                    r.Entities.Packet.Sort(xSorts.Items(i), True)
+                Next
+            End If
+            Return r
+        End SyncLock
+    End Function
+
+    Friend Function ReadEntity(sType As String, xFilter As dbFilter) As Entity
+        SyncLock mLock
+            Dim x As XmlElement = Find(sType, xFilter).FirstOrDefault
+            Return If(x Is Nothing, Nothing, New Entity(Shape(x, Nothing).XmlElement))
+        End SyncLock
+    End Function
+
+    Friend Function Live(s As Session, sType As String, xFilter As dbFilter, xFields As dbFields, bMonitor As Boolean) As Entities
+        SyncLock mLock
+            Dim w As New Watch With {.Session = s, .Type = sType, .Filter = xFilter, .Fields = xFields, .List = New Entities}
+            For Each x In Find(sType, xFilter)
+                w.Ids.Add(New dbPacket(x).Id)
+                w.List.Add(Shape(x, xFields))
+            Next
+            If bMonitor Then mLists.Add(w)
+            Return w.List
+        End SyncLock
+    End Function
+
+    Friend Function Monitor(s As Session, sType As String, sMonitorId As String, xFilter As dbFilter, xEvents As dbEvents, xFields As dbFields) As dbResult
+        SyncLock mLock
+            mMonitors.RemoveAll(Function(w) w.Session Is s AndAlso w.MonitorId = sMonitorId)
+            mMonitors.Add(New Watch With {.Session = s, .Type = sType, .MonitorId = sMonitorId, .Filter = xFilter, .Events = xEvents, .Fields = xFields})
+            Return Read(sType, xFilter, xFields, Nothing, Nothing)
+        End SyncLock
+    End Function
+
+    ' Sets the values on every matching row; with CanCreate a row made of the filter's pairs is created when none matches.
+    Friend Function Write(sType As String, xFilter As dbFilter, xValues As dbPacket, xOptions As dbOptions) As dbResult
+        SyncLock mLock
+            Dim l As List(Of XmlElement) = Find(sType, xFilter)
+            If l.Count = 0 AndAlso xOptions IsNot Nothing AndAlso xOptions.Has("CanCreate") AndAlso xFilter IsNot Nothing Then
+                Dim x As XmlElement = NewRow(sType, xFilter)
+                Apply(x, xValues, True)
+                Save()
+                Changed(sType, x, "", False)
+                Return Result({Shape(x, Nothing)})
+            End If
+            If l.Count = 0 Then Return Failure("NOTFOUND", "No matching " & sType & " entry")
+            For Each x In l
+                Dim sChanges As String = Apply(x, xValues, True)
+                If Len(sChanges) = 0 Then Continue For
+                Save()
+                Changed(sType, x, sChanges, False)
+            Next
+            Return Result(l.Select(Function(x) Shape(x, Nothing)))
+        End SyncLock
+    End Function
+
+    Friend Function Create(sType As String, xValues As dbPacket) As dbResult
+        SyncLock mLock
+            Dim sId As String = CStr(xValues.Value("Id", ""))
+            If Len(sId) > 0 AndAlso Find(sType, New dbFilter("Id", sId)).Count > 0 Then Return Failure("EXISTS", sType & " " & sId & " already exists")
+            Dim x As XmlElement = NewRow(sType, xValues)
+            Save()
+            Changed(sType, x, "", False)
+            Dim r As dbResult = Result({Shape(x, Nothing)})
+            r.Packet.Id = New dbPacket(x).Id
+            Return r
+        End SyncLock
+    End Function
+
+    Friend Function Delete(sType As String, xFilter As dbFilter) As dbResult
+        SyncLock mLock
+            Dim l As List(Of XmlElement) = Find(sType, xFilter)
+            For Each x In l
+                x.ParentNode.RemoveChild(x)
+                Save()
+                Changed(sType, x, "", True)
+            Next
+            Return Result(l.Select(Function(x) Shape(x, Nothing)))
+        End SyncLock
+    End Function
+
+    ' Commands that would drive outside machines only set the State and Text of the stand-in's own rows.
+    Friend Function Command(s As Session, sType As String, sCommand As String, xValues As dbPacket) As dbResult
+        SyncLock mLock
+            Dim sId As String = CStr(xValues.Value("Id", ""))
+            Select Case UCase(sType) & "." & UCase(sCommand)
+                Case "SESSION.STARTSERVICE", "SESSION.STOPSERVICE"
+                    Dim sService As String = CStr(xValues.Value("Service", ""))
+                    Dim l = Rows("EQUIPMENT").Where(Function(x) sService <> "" AndAlso (String.Equals(New dbPacket(x).Id, sService, StringComparison.OrdinalIgnoreCase) OrElse String.Equals(CStr(New dbPacket(x).Value("Service", "")), sService, StringComparison.OrdinalIgnoreCase))).ToList
+                    If l.Count = 0 Then Return Failure("NOTFOUND", "No service " & sService)
+                    Dim bStart As Boolean = UCase(sCommand) = "STARTSERVICE"
+                    Return Write("EQUIPMENT", New dbFilter("Id", New dbPacket(l(0)).Id), New dbPacket("Values", If(bStart, "State=ONLINE,Text=Service started", "State=OFFLINE,Text=Service stopped")), Nothing)
+                Case "SESSION.RESET"
+                    Dim xTarget As Session = mSessions.FirstOrDefault(Function(x) String.Equals(x.RowId, sId, StringComparison.OrdinalIgnoreCase))
+                    If xTarget Is Nothing Then Return Delete("SESSION", New dbFilter("Id", sId))
+                    Disconnect(xTarget)
+                    xTarget.RaiseDisconnected(New dbPacket("SESSION", "Id=" & sId))
+                    Return New dbResult("SUCCESS")
+                Case "EQUIPMENT.DIRECTORY"
+                    Return Write(sType, New dbFilter("Id", sId), New dbPacket("Values", "Text=Directory download requested at " & Now.ToString("HH:mm:ss")), Nothing)
+                Case "SYSTEMPAGE.REFRESHUSERS", "SYSTEMPAGE.REFRESHAVAILABILITY"
+                    Return Write(sType, New dbFilter("Id", sId), New dbPacket("Values", "Text=" & sCommand & " requested at " & Now.ToString("HH:mm:ss")), New dbOptions("CanCreate"))
+                Case "EQUIPMENT.VALIDATEDESTINATION"
+                    Dim x As XmlElement = Find(sType, New dbFilter("Id", sId)).FirstOrDefault
+                    If x Is Nothing Then Return Failure("NOTFOUND", "No EQUIPMENT " & sId)
+                    s.Respond("VALIDATEDESTINATION", New dbResult("SUCCESS", Dialled(New dbPacket(x), CStr(xValues.Value("Destination", "")))))
+                    Return New dbResult("SUCCESS")
+            End Select
+            If UCase(sCommand) = "RESET" Then Return Write(sType, New dbFilter("Id", sId), New dbPacket("Values", "State=Reset,Text=Reset requested"), Nothing)
+            Return Failure("NOTSUPPORTED", "Unknown command " & sCommand & " for " & sType)
+        End SyncLock
+    End Function
+
+    ' How the site would dial a number, from its stored country code, area code and outside-line digits.
+    Private Function Dialled(xSite As dbPacket, sDestination As String) As dbPacket
+        Dim sDigits As String = New String(sDestination.Where(Function(c) Char.IsDigit(c)).ToArray)
+        Dim sCountry As String = CStr(xSite("LocationCountry", "")), sArea As String = CStr(xSite("LocationArea", "")).TrimStart("0"c)
+        Dim sOut As String = CStr(xSite("TrunkAccess", "")), sNumber As String, sText As String
+        If Trim(sDestination).StartsWith("+") Then
+            If Len(sCountry) > 0 AndAlso sDigits.StartsWith(sCountry) Then
+                Dim sNational As String = Mid(sDigits, Len(sCountry) + 1)
+                If Len(sArea) > 0 AndAlso sNational.StartsWith(sArea) Then
+                    sNumber = sOut & Mid(sNational, Len(sArea) + 1)
+                    sText = "Local call within area code " & sArea
+                Else
+                    sNumber = sOut & If(sCountry = "1", "1", "0") & sNational
+                    sText = "National call"
+                End If
+            Else
+                sNumber = sOut & If(sCountry = "1", "011", "00") & sDigits
+                sText = "International call"
+            End If
+        ElseIf Len(sDigits) <= 6 Then
+            sNumber = sDigits
+            sText = "Internal number"
+        Else
+            sNumber = sOut & sDigits
+            sText = "External call"
+        End If
+        Dim p As New dbPacket("Result")
+        p("Destination") = sDestination
+        p("Number") = sNumber
+        p("Text") = sText & ": " & sNumber
+        Return p
+    End Function
+
+    ' Files live in a folder beside the data file.
+    Private Function FileFolder() As String
+        Return Path.Combine(Path.GetDirectoryName(Path.GetFullPath(mPath)), Path.GetFileNameWithoutExtension(mPath) & "_files")
+    End Function
+
+    Friend Function Upload(sFile As String) As dbResult
+        SyncLock mLock
+            If Not File.Exists(sFile) Then Return Failure("NOTFOUND", "No file " & sFile)
+            Directory.CreateDirectory(FileFolder())
+            Dim sName As String = Path.GetFileName(sFile)
+            File.Copy(sFile, Path.Combine(FileFolder(), sName), True)
+            Return Result({New dbPacket("File", "Filename=" & sName)})
+        End SyncLock
+    End Function
+
+    Friend Sub Download(sName As String, sLocal As String)
+        SyncLock mLock
+            File.Copy(Path.Combine(FileFolder(), Path.GetFileName(sName)), sLocal, True)
+        End SyncLock
+    End Sub
+End Module
