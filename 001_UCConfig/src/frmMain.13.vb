@@ -275,7 +275,7 @@ L0:
         ' one the new instance sees. For example, "-Language=DE -X" becomes "-Not=DE -X
         ' -Language=FR". End runs only if the new process started; otherwise this instance keeps
         ' running.
-        If Process.Start(My.Application.Info.DirectoryPath & "\" & My.Application.Info.AssemblyName & ".exe", Replace(gMdiCommand, "-Language=", "-Not=") & " -Language=" & sCurrenctLanguage) IsNot Nothing Then End 'Restart
+        If Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, My.Application.Info.AssemblyName & ".exe"), Replace(gMdiCommand, "-Language=", "-Not=") & " -Language=" & sCurrenctLanguage) IsNot Nothing Then End 'Restart
 
         Exit Sub
 L0:

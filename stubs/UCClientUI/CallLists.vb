@@ -27,11 +27,14 @@ Public Class LiveList
     Protected Overridable Sub Fill()
         Grid.Rows.Clear()
         For Each xRow As dbPacket In Shown(If(m_Entities, New Entities).ToList())
+            Dim xValues = xRow.SubPackets.Where(Function(x) x.Count = 0 AndAlso Not String.Equals(x.Name, "Id", StringComparison.OrdinalIgnoreCase)).ToList()
+            For Each x As dbPacket In xValues
+                If Grid.Columns(x.Name) Is Nothing Then Grid.Columns.Add(x.Name, Translate(x.Name))
+            Next
+            If Grid.ColumnCount = 0 Then Continue For
             Dim r As DataGridViewRow = Grid.Rows(Grid.Rows.Add())
             r.Tag = xRow.Id
-            For Each x As dbPacket In xRow.SubPackets
-                If x.Count > 0 OrElse String.Equals(x.Name, "Id", StringComparison.OrdinalIgnoreCase) Then Continue For
-                If Grid.Columns(x.Name) Is Nothing Then Grid.Columns.Add(x.Name, Translate(x.Name))
+            For Each x As dbPacket In xValues
                 r.Cells(x.Name).Value = x.InnerText
             Next
         Next
