@@ -23,7 +23,7 @@ Proceed:
 
         If m_Entity IsNot Nothing Then
             ' A new package has no entity yet, so the grid is initialized with Nothing.
-            mEntities = gSession.dbGetEntities("linkComputerPackage", New dbFilter("PackageId=" & m_Entity.Id), New dbFields("All,Computer\ShortName,Computer\Name"), True)
+            mEntities = gSession.dbGetEntities("LINKCOMPUTERPACKAGE", New dbFilter("PackageId=" & m_Entity.Id), New dbFields("All,Computer\ShortName,Computer\Name"), True)
         End If
         grdComputer.Initialize(mEntities)
 
@@ -81,16 +81,12 @@ Proceed:
         ' Whole kilobytes, rounded down: 1,500,000 bytes gives 1464Kb.
         txtSize.Text = Int(FileLen(dlg.FileName) / 1024) & QT("Kb")
 
-        ' The record is saved here, before the size check, so a file over the limit still leaves
-        ' its name, version and size saved.
-        OK_Button_Click(Nothing, Nothing)
-
-
         ' The limit is 10,000,000 bytes, about 9765Kb as shown in the size box.
         If FileLen(dlg.FileName) > 10000000 Then
             MsgBox(QT("The file is too large to upload", False, gAppDisplayName), MsgBoxStyle.Exclamation)
             Exit Sub
         End If
+        OK_Button_Click(Nothing, Nothing)
 
 
         dbRes = gSession.UploadFile(dlg.FileName)
@@ -144,7 +140,7 @@ Proceed:
             sId = Row.Tag
             ' Rows with an empty Tag are skipped, since their Tag would give an empty Id filter.
             If Len(sId) > 0 Then
-                gSession.dbDelete("linkComputerPackage", New dbFilter("Id=" & sId))
+                gSession.dbDelete("LINKCOMPUTERPACKAGE", New dbFilter("Id=" & sId))
             End If
         Next
 

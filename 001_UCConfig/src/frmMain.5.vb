@@ -126,6 +126,8 @@ Err_:
 
             Case "USERPROFILE"
                 fEdit = New editUserProfile : grd = grdUserProfile
+            Case "AVAILABILITY"
+                grd = grdAvailability
             Case "SESSION"
                 ' Sessions have no edit form, so EDIT exits early for them.
                 grd = grdSession
@@ -245,6 +247,7 @@ Err_:
             Case "IMPORTPACKAGE"
                 Dim oPackage As New editPackagePC
                 oPackage.btnUpload_Click(Nothing, Nothing)
+                oPackage.Dispose()
 
             Case "SENDPACKAGE"
                 oValues = New UCClient.dbValues
