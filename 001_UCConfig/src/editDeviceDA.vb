@@ -59,7 +59,7 @@ ErrorHandler:
         DealError(Err.Description & "  @  editDeviceDE.cmb_SelectedIndexChanged")
         Resume Next
     End Sub
-    Private Sub txt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.TextChanged, txtShortName.TextChanged, cmbDepartment.TextChanged, txtState.TextChanged
+    Private Sub txt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtName.TextChanged, txtShortName.TextChanged, cmbDepartment.TextChanged, txtState.TextChanged, txtDDI.TextChanged
         On Error GoTo ErrorHandler
         ' The field name is the control name minus its three-letter prefix, e.g. txtShortName
         ' gives ShortName, so renaming a control changes the field written.

@@ -96,6 +96,7 @@ Partial Public Class frmMain
                     If IsTrue(GetBrandingInteger("PbxParks", "1")) Then xSec.Add("DevicesDP:" & sId, "Parks")
                     If IsTrue(GetBrandingInteger("PbxGroups", "1")) Then xSec.Add("DevicesDG:" & sId, "Ring groups")
                     If IsTrue(GetBrandingInteger("PbxSpeeddials", "1")) Then xSec.Add("DevicesDS:" & sId, "Speed dials")
+                    xSec.Add("DevicesDF:" & sId, "Features")
                     ' Virtual devices use one fixed equipment id rather than the site id. The
                     ' DEVICESDV case in ItemClick filters on the same id, so both must stay equal.
                     If (gBeta Or IsTrue(GetBrandingInteger("PbxVirtual", "0"))) Then xSec.Add("DevicesDV:10000000-1000-1000-1000-100000000c06", "Virtual devices")

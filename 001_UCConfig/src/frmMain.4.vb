@@ -72,7 +72,6 @@ Begin:
                 siteInter.Text = hResponse.FirstEntity("Intersite")
                 siteLocal.Text = hResponse.FirstEntity("LocalAreas")
                 siteTapi.Checked = IsTrue(hResponse.FirstEntity("TapiRules", "0"))
-                siteButtons.Enabled = bWizard
                 ' Removal is enabled only for ids longer than one character.
                 siteRemove.Enabled = (Len(sId) > 1)
                 siteRemove.Visible = (Not bWizard And Not gRunAsMdi And Not gTapiConfig)
@@ -101,6 +100,7 @@ Begin:
                     siteTenantId.Visible = True
                 End If
 
+                siteButtons.Enabled = bWizard
                 siteTest.Enabled = True
                 siteName.Focus()
 
@@ -361,7 +361,7 @@ Begin:
                 elThis.ToStringName = "Name"
                 pbxVersion.Items.Add(elThis)
 
-                SetComboId(pbxVersion, hResponse.FirstEntity("Version", "Version4"))
+                SetComboId(pbxVersion, hResponse.FirstEntity("Version", "4"))
 
                 pbxDirMode.Items.Clear()
                 ' Split always yields at least one entry, even for an empty string. The combo is
@@ -442,6 +442,9 @@ Begin:
                 ' rather than left from the last draw.
                 If elThis Is Nothing OrElse Not elThis.Valid Then elThis = New dbPacket()
                 recSave.Tag = elThis.Id
+                recStopStart.Tag = elThis("Service")
+                recStopStart.Enabled = Len(recStopStart.Tag) > 0
+                recButtons.Enabled = True
 
                 SetComboId(recType, elThis("Recorder"))
                 recRetServer.Text = elThis("DriverSettings\SenseIp")

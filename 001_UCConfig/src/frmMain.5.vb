@@ -26,7 +26,16 @@ Err_:
         Resume Next
     End Sub
 
-    Private Sub grd_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdUser.CellDoubleClick, grdGroup.CellDoubleClick, grdPolicy.CellDoubleClick, grdDevice_DE.CellDoubleClick, grdDevice_DA.CellDoubleClick, grdDevice_DT.CellDoubleClick, grdDevice_DF.CellDoubleClick, grdComputer_PC.CellDoubleClick, grdUserProfile.CellDoubleClick, grdPackage_PC.CellDoubleClick, grdSession.CellDoubleClick, grdFederation.CellDoubleClick, grdAddressBook.CellDoubleClick, grdRule.CellDoubleClick, grdChannel.CellDoubleClick, grdDevice_DG.CellDoubleClick, grdDevice_DS.CellDoubleClick, grdComputer_PM.CellDoubleClick, grdGeoLocation.CellDoubleClick, grdAvailability.CellDoubleClick, grdTenant.CellDoubleClick, grdDevice_DV.CellDoubleClick
+    Private Sub recStopStart_Click(sender As Object, e As System.EventArgs) Handles recStopStart.Click
+        On Error GoTo Err_
+        gSession.dbCommand("SESSION", IIf(InStr("OFFLINE,UNKNOWN", recStatus.Tag, vbTextCompare) > 0, "StartService", "StopService"), New UCClient.dbPacket("Packet", "Service=" & recStopStart.Tag))
+        Exit Sub
+Err_:
+        DealError(Err.Description & "  @  frmMain.recStopStart_Click")
+        Resume Next
+    End Sub
+
+    Private Sub grd_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdUser.CellDoubleClick, grdGroup.CellDoubleClick, grdPolicy.CellDoubleClick, grdDevice_DE.CellDoubleClick, grdDevice_DA.CellDoubleClick, grdDevice_DT.CellDoubleClick, grdDevice_DF.CellDoubleClick, grdComputer_PC.CellDoubleClick, grdUserProfile.CellDoubleClick, grdPackage_PC.CellDoubleClick, grdSession.CellDoubleClick, grdFederation.CellDoubleClick, grdAddressBook.CellDoubleClick, grdRule.CellDoubleClick, grdChannel.CellDoubleClick, grdDevice_DG.CellDoubleClick, grdDevice_DS.CellDoubleClick, grdComputer_PM.CellDoubleClick, grdGeoLocation.CellDoubleClick, grdAvailability.CellDoubleClick, grdTenant.CellDoubleClick, grdDevice_DV.CellDoubleClick, grdDevice_DP.CellDoubleClick
         On Error GoTo Err_
         ' A negative RowIndex is the header row, which has no entity to edit.
         If e.RowIndex < 0 Then Exit Sub
@@ -40,7 +49,7 @@ Err_:
         Resume Next
     End Sub
 
-    Private Sub tsButtonClick(sender As Object, sButton As String) Handles tsUser.ButtonClick, tsGroup.ButtonClick, tsPolicy.ButtonClick, tsDevice_DE.ButtonClick, tsDevice_DT.ButtonClick, tsDevice_DA.ButtonClick, tsComputer_PC.ButtonClick, tsPackage_PC.ButtonClick, tsUserProfile.ButtonClick, tsCall.ButtonClick, tsSession.ButtonClick, tsFederation.ButtonClick, tsAddressBook.ButtonClick, tsRule.ButtonClick, tsMatching.ButtonClick, tsDevice_DG.ButtonClick, tsDevice_DS.ButtonClick, tsComputer_PM.ButtonClick, tsGeoLocation.ButtonClick, tsAvailability.ButtonClick, tsTenant.ButtonClick, tsDevice_DV.ButtonClick
+    Private Sub tsButtonClick(sender As Object, sButton As String) Handles tsUser.ButtonClick, tsGroup.ButtonClick, tsPolicy.ButtonClick, tsDevice_DE.ButtonClick, tsDevice_DT.ButtonClick, tsDevice_DA.ButtonClick, tsComputer_PC.ButtonClick, tsPackage_PC.ButtonClick, tsUserProfile.ButtonClick, tsCall.ButtonClick, tsSession.ButtonClick, tsFederation.ButtonClick, tsAddressBook.ButtonClick, tsRule.ButtonClick, tsMatching.ButtonClick, tsDevice_DG.ButtonClick, tsDevice_DS.ButtonClick, tsComputer_PM.ButtonClick, tsGeoLocation.ButtonClick, tsAvailability.ButtonClick, tsTenant.ButtonClick, tsDevice_DV.ButtonClick, tsDevice_DP.ButtonClick, tsDevice_DF.ButtonClick
         On Error GoTo Err_
         ' EntityType is read late-bound from the toolbar, so every wired toolbar must expose it.
         tsButtonClick2(UCase(sender.EntityType.ToString), sButton)
@@ -95,13 +104,13 @@ Err_:
                     Case "DP"
                         fEdit = New editDeviceDP : grd = grdDevice_DP
                     Case "DS"
-                        ' DS devices share the DT edit form. The ClassType value set below is what
-                        ' tells them apart.
-                        fEdit = New editDeviceDT : grd = grdDevice_DS
+                        fEdit = New editDeviceDS : grd = grdDevice_DS
                     Case "DA"
                         fEdit = New editDeviceDA : grd = grdDevice_DA
                     Case "DV"
                         fEdit = New editDeviceDV : grd = grdDevice_DV
+                    Case "DF"
+                        grd = grdDevice_DF
                 End Select
                 oValues.Value("ClassType") = sEntity
                 ' The device grid's Tag holds the equipment id that new devices are attached to.
@@ -270,7 +279,7 @@ Err_:
         Resume Next
     End Sub
 
-    Private Sub site_Changed(sender As Object, e As EventArgs) Handles siteCountry.TextChanged, siteArea.TextChanged, siteLanguage.TextChanged, siteName.TextChanged, siteTapi.CheckedChanged, siteLocal.TextChanged, siteInter.TextChanged
+    Private Sub site_Changed(sender As Object, e As EventArgs) Handles siteCountry.TextChanged, siteArea.TextChanged, siteLanguage.TextChanged, siteName.TextChanged, siteTapi.CheckedChanged, siteLocal.TextChanged, siteInter.TextChanged, siteTenantId.SelectedIndexChanged
         On Error GoTo Err_
         Dim oLocation As basUCConfig.Location
         ' Any site edit marks the form dirty and disables test and local-number entry until the
@@ -363,7 +372,7 @@ Err_:
         DealError(Err.Description & "  @  frmMain.site_Changed")
         Resume Next
     End Sub
-    Private Sub adv_Changed(sender As Object, e As EventArgs) Handles advDISA.TextChanged, advPublicIP.TextChanged, advRegisterTimer.TextChanged
+    Private Sub adv_Changed(sender As Object, e As EventArgs) Handles advDISA.TextChanged, advPublicIP.TextChanged, advRegisterTimer.TextChanged, advAAMode.CheckedChanged, advDomain.TextChanged
         On Error GoTo Err_
 
         ' Advanced settings only mark the form dirty and enable their save buttons.

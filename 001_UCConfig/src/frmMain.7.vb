@@ -59,11 +59,14 @@ site_next:
                     tapButtons.Enabled = False
                 Case "PBX"
 
-                    ItemClick("PBX")
+                    ItemClick("PBX:" & m_CurrentPageId)
                     pbxButtons.Enabled = False
                 Case "REC"
-                    ItemClick("REC")
+                    ItemClick("REC:" & m_CurrentPageId)
                     recButtons.Enabled = False
+                Case "ADV"
+                    ItemClick("Advanced:" & m_CurrentPageId)
+                    advButtons.Enabled = False
                 Case "OCS"
                     ItemClick("OCS")
                     ocsButtons.Enabled = False
