@@ -31,7 +31,14 @@ Public Class Translation
         If sText Is Nothing Then Return ""
         If Not mDic.TryGetValue(sText.Replace("&", ""), s) Then s = sText
         If Not bAccelerator Then s = s.Replace("&", "")
-        Return s.Replace("<1>", sP1).Replace("<2>", sP2)
+        s = s.Replace("<1>", sP1).Replace("<2>", sP2)
+        ' "<1 entry>" counts: "1 entry", "3 entries".
+        Return Text.RegularExpressions.Regex.Replace(s, "<([12]) (\w+)>", Function(m) Plural(If(m.Groups(1).Value = "1", sP1, sP2), m.Groups(2).Value))
+    End Function
+
+    Private Shared Function Plural(sCount As String, sWord As String) As String
+        If Val(sCount) = 1 Then Return sCount & " " & sWord
+        Return sCount & " " & If(sWord.EndsWith("y"), sWord.Substring(0, sWord.Length - 1) & "ies", sWord & "s")
     End Function
 End Class
 
