@@ -18,7 +18,8 @@ Public Class ctlSection
 
     ''' <summary>
     ''' The site's device classes, e.g. "DE,DT,DG". Items whose page is Devices&lt;CC&gt; show only
-    ''' when CC is in the list; an empty list shows them all.
+    ''' when CC is in the list. A list with no first entry (a site without classes; beta adds ",DV") shows
+    ''' them all.
     ''' </summary>
     Public Property Classes() As String
         Get
@@ -116,7 +117,7 @@ L0:
 
     Private Function ItemShown(ByVal sTag As String) As Boolean
         Dim sPage As String = UCase(Mid(sTag, 1, InStr(sTag & ":", ":") - 1))
-        If Mid(sPage, 1, 7) <> "DEVICES" Or Len(Replace(m_Classes, ",", "")) = 0 Then Return True
+        If Mid(sPage, 1, 7) <> "DEVICES" Or Len(Trim(Split(m_Classes, ",")(0))) = 0 Then Return True
         Return InStr("," & UCase(Replace(m_Classes, " ", "")) & ",", "," & Mid(sPage, 8) & ",") > 0
     End Function
 
