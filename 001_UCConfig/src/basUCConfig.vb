@@ -55,7 +55,7 @@ Module basUCConfig
         gProductName = GetBrandingText("ConfigCaption", gProductName)
 
         ' The switch may appear anywhere on the command line, in any letter case.
-        gBeta = InStr(Command(), "-beta", vbTextCompare) > 0
+        gBeta = InStr(gMdiCommand, "-beta", vbTextCompare) > 0
 
         ' Partner ids are compared in upper case. The listed partners always get the calendar,
         ' XARIOS loses messaging and presence, and every other partner gets the calendar only in a

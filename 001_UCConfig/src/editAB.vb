@@ -77,7 +77,7 @@ ET:
         Resume Next
     End Sub
 
-    Private Sub cmb_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTenantId.SelectedIndexChanged
+    Private Sub cmb_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTenantId.SelectedIndexChanged, cmbMode.SelectedIndexChanged
         On Error GoTo ET
         ' "cmbTenantId" gives the key "TenantId"; the value is the late-bound Id of the selected
         ' packet, which is an empty string for the "(None)" entry.
@@ -160,6 +160,10 @@ ET:
             Next
             gxABs = mScan
             gxABs.Sort("Description", True)
+            ' The scan starts before the dialog is shown; wait until it has a window (or is gone).
+            Do Until IsHandleCreated Or IsDisposed
+                Thread.Sleep(20)
+            Loop
             If Me.Visible Then
                 ' The list is handed back to the UI thread as the state. When the form has closed,
                 ' the list is still kept in gxABs but nothing is redrawn.

@@ -47,7 +47,7 @@ L0:
         Resume Next
     End Sub
 
-    Private Sub online_TextChanged(sender As Object, e As EventArgs) Handles onlineActivate.CheckStateChanged
+    Private Sub online_TextChanged(sender As Object, e As EventArgs) Handles onlineActivate.CheckStateChanged, remoteActivate.CheckStateChanged
         On Error GoTo L0
         bDirty = True
         onlineButtons.Enabled = True
@@ -69,7 +69,7 @@ L0:
         Resume Next
     End Sub
 
-    Private Sub ocs_TextChanged(sender As Object, e As EventArgs) Handles ocsTlsPort.TextChanged, ocsTcpPort.TextChanged, ocsActivate.CheckStateChanged
+    Private Sub ocs_TextChanged(sender As Object, e As EventArgs) Handles ocsTlsPort.TextChanged, ocsTcpPort.TextChanged, ocsActivate.CheckStateChanged, ocsE164.CheckStateChanged, ocsI164.CheckStateChanged
         On Error GoTo L0
         bDirty = True
         ocsButtons.Enabled = True
@@ -363,7 +363,7 @@ L0:
         Resume Next
     End Sub
 
-    Private Sub parLog_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub parLog_DoubleClick(sender As Object, e As EventArgs) Handles parLog.DoubleClick
         On Error GoTo L0
         parLog.Items.Clear()
 
@@ -549,7 +549,7 @@ L0:
         Resume Next
     End Sub
 
-    Private Sub ad_TextChanged(sender As Object, e As EventArgs) Handles adActivate.CheckedChanged, adUsername.TextChanged, adPassword.TextChanged, adDomain.TextChanged
+    Private Sub ad_TextChanged(sender As Object, e As EventArgs) Handles adActivate.CheckedChanged, adUsername.TextChanged, adPassword.TextChanged, adDomain.TextChanged, adContainer.TextChanged, adGroup.TextChanged, adMode1.CheckedChanged, adMode2.CheckedChanged
         On Error GoTo L0
         bDirty = True
         adButtons.Enabled = True
@@ -576,7 +576,7 @@ L0:
 
         Exit Sub
 L0:
-        DealError(Err.Description & "  @  adForceNow_Click")
+        DealError(Err.Description & "  @  calForceNow_Click")
         Resume Next
     End Sub
 

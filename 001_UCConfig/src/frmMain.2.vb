@@ -300,7 +300,7 @@ L1:
 
             ' The Partner Gateway item shows for one partner id, or when the command line contains
             ' "-ucpg" in any case.
-            If UCase(libBranding.GetBrandingText("PartnerId", "")) = "MIRAGE" Or InStr(Command(), "-ucpg", CompareMethod.Text) > 0 Then
+            If UCase(libBranding.GetBrandingText("PartnerId", "")) = "MIRAGE" Or InStr(gMdiCommand, "-ucpg", CompareMethod.Text) > 0 Then
                 uPanel.Add("Partner", "Partner Gateway")
             End If
 

@@ -396,4 +396,14 @@ Err_:
         DealError(Err.Description & "  @  frmMain.arch_Changed")
         Resume Next
     End Sub
+    Private Sub geo_Changed(sender As Object, e As EventArgs) Handles geoCheckbox.CheckedChanged, geoTextbox.TextChanged
+        On Error GoTo Err_
+        bDirty = True
+        geoButtons.Enabled = True
+        Exit Sub
+
+Err_:
+        DealError(Err.Description & "  @  frmMain.geo_Changed")
+        Resume Next
+    End Sub
 End Class

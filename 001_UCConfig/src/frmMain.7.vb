@@ -8,7 +8,7 @@ Partial Public Class frmMain
 
 #Region "Control Change Events"
     '   Button changes
-    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles siteCancel.Click, pbxCancel.Click, extBack.Click, licBack.Click, matchCancel.Click, fedCancel.Click, archCancel.Click, ocsCancel.Click, recCancel.Click, adsCancel.Click, calCancel.Click, secCancel.Click, advCancel.Click, parCancel.Click
+    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles siteCancel.Click, pbxCancel.Click, extBack.Click, licBack.Click, matchCancel.Click, fedCancel.Click, archCancel.Click, ocsCancel.Click, recCancel.Click, adsCancel.Click, calCancel.Click, secCancel.Click, advCancel.Click, parCancel.Click, geoCancel.Click, onlineCancel.Click
         ' Any runtime error is reported through Common.DealError, and execution resumes at the
         ' statement after the one that failed.
         On Error GoTo site_error
@@ -76,7 +76,7 @@ site_next:
                 Case "SEC"
                     ItemClick("SECURITY")
                 Case "ADS"
-                    ItemClick("USERSYNC")
+                    ItemClick("AD")
                     adButtons.Enabled = False
                 Case "CAL"
                     ItemClick("CALENDAR")

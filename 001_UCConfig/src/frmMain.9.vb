@@ -376,7 +376,7 @@ oops:
                 ocsStatus.Text = QT(CStr(Packet.Value("State", Nothing)), False, "", "")
                 ' Log lines are stamped to a tenth of a second, for example "14:03:07.4  text".
                 If Len(Msg) > 0 Then ocsLog.Items.Add(Format(Now, "HH:mm:ss.f") & "  " & Msg)
-            Case "PARTNER"
+            Case "PARTNERGATEWAY"
                 parStatus.Text = QT(CStr(Packet.Value("State", Nothing)), False, "", "")
                 If Len(Msg) > 0 Then parLog.Items.Add(Format(Now, "HH:mm:ss.f") & "  " & Msg)
             Case "AD"

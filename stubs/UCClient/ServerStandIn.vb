@@ -135,6 +135,9 @@ Friend Module ServerStandIn
         mDoc.DocumentElement.AppendChild(x)
         Dim p As New dbPacket(x)
         If Len(CStr(xValues.Value("Id", ""))) = 0 Then p.Id = Guid.NewGuid.ToString
+        ' The types whose lists the client filters by EntityType get their type code.
+        Dim iCode As Integer = Array.IndexOf({"FEDERATION", "GEOLOCATION", "CHANNEL"}, UCase(sType))
+        If iCode >= 0 Then p("EntityType") = {"FD", "GL", "CM"}(iCode)
         Apply(x, xValues, Len(p.Id) > 0)
         Return x
     End Function
