@@ -297,7 +297,7 @@ Friend Module ServerStandIn
                 Case "EQUIPMENT.VALIDATEDESTINATION"
                     Dim x As XmlElement = Find(sType, New dbFilter("Id", sId)).FirstOrDefault
                     If x Is Nothing Then Return Failure("NOTFOUND", "No EQUIPMENT " & sId)
-                    s.Respond("VALIDATEDESTINATION", New dbResult("SUCCESS", Dialled(New dbPacket(x), CStr(xValues.Value("Destination", "")))))
+                    s.Respond("VALIDATEDESTINATION", Result({Dialled(New dbPacket(x), CStr(xValues.Value("Destination", "")))}))
                     Return New dbResult("SUCCESS")
             End Select
             If UCase(sCommand) = "RESET" Then Return Write(sType, New dbFilter("Id", sId), New dbPacket("Values", "State=Reset,Text=Reset requested"), Nothing)
