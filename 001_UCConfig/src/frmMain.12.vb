@@ -293,7 +293,7 @@ ErrHandler:
         DealError(Err.Description & "  @  DoAction")
         Resume Next
     End Function
-    Private Sub ts_SearchChanged(ByVal sender As Object, ByVal sText As String) Handles tsComputer_PM.SearchChanged, tsCall.SearchChanged, tsDevice_DA.SearchChanged, tsDevice_DE.SearchChanged, tsDevice_DF.SearchChanged, tsDevice_DG.SearchChanged, tsDevice_DS.SearchChanged, tsDevice_DT.SearchChanged, tsDevice_DV.SearchChanged, tsGroup.SearchChanged, tsPackage_PC.SearchChanged, tsPolicy.SearchChanged, tsUserProfile.SearchChanged, tsSession.SearchChanged, tsAvailability.SearchChanged, tsUser.SearchChanged, tsComputer_PC.SearchChanged, tsFederation.SearchChanged, tsAddressBook.SearchChanged, tsTenant.SearchChanged, tsMatching.SearchChanged, tsGeoLocation.SearchChanged, tsRule.SearchChanged, tsCallHistory.SearchChanged, tsAD.SearchChanged
+    Private Sub ts_SearchChanged(ByVal sender As Object, ByVal sText As String) Handles tsComputer_PM.SearchChanged, tsCall.SearchChanged, tsDevice_DA.SearchChanged, tsDevice_DE.SearchChanged, tsDevice_DF.SearchChanged, tsDevice_DG.SearchChanged, tsDevice_DS.SearchChanged, tsDevice_DT.SearchChanged, tsDevice_DP.SearchChanged, tsDevice_DV.SearchChanged, tsGroup.SearchChanged, tsPackage_PC.SearchChanged, tsPolicy.SearchChanged, tsUserProfile.SearchChanged, tsSession.SearchChanged, tsAvailability.SearchChanged, tsUser.SearchChanged, tsComputer_PC.SearchChanged, tsFederation.SearchChanged, tsAddressBook.SearchChanged, tsTenant.SearchChanged, tsMatching.SearchChanged, tsGeoLocation.SearchChanged, tsRule.SearchChanged, tsCallHistory.SearchChanged, tsAD.SearchChanged
         On Error GoTo ErrHandler
         Dim oGrid As DataGridView
         Dim bMatch As Boolean
@@ -315,7 +315,7 @@ ErrHandler:
             Case "DEVICE_DV" : oGrid = grdDevice_DV
             Case "COMPUTER_PC" : oGrid = grdComputer_PC
             Case "COMPUTER_PM" : oGrid = grdComputer_PM
-            Case "PACKAGE" : oGrid = grdPackage_PC
+            Case "PACKAGE_PC" : oGrid = grdPackage_PC
             Case "USERPROFILE" : oGrid = grdUserProfile
             Case "CALL" : oGrid = lstCalls.Grid
             Case "CALLHISTORY" : oGrid = lstCallHistory.Grid

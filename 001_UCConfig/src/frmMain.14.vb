@@ -83,7 +83,7 @@ ExitHere:
 
   End Sub
 
-  Private Sub btnSupport_Click(sender As Object, e As EventArgs)
+  Private Sub btnSupport_Click(sender As Object, e As EventArgs) Handles btnSupport.Click
     On Error GoTo Err_
     GoTo ExitHere
 

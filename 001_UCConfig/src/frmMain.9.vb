@@ -278,14 +278,13 @@ oops:
                 pnlPage = pnlTrunks
                 sPage = "DEVICESDT:" & gWizardEquipId
             Case "DEVICESDG"
-                pnlPage = pnlGroups
+                pnlPage = pnlGroups2
                 sPage = "DEVICESDG:" & gWizardEquipId
             Case "DEVICESDA"
                 pnlPage = pnlAgents
                 sPage = "DEVICESDA:" & gWizardEquipId
             Case "DEVICESDV"
-                ' Shares the groups panel with DEVICESDG but passes a different key to ItemClick.
-                pnlPage = pnlGroups
+                pnlPage = pnlVirtuals
                 sPage = "DEVICESDV:" & gWizardEquipId
             Case "RULES"
                 pnlPage = pnlRules
