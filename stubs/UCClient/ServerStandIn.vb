@@ -250,6 +250,7 @@ Friend Module ServerStandIn
 
     Friend Function Create(sType As String, xValues As dbPacket) As dbResult
         SyncLock mLock
+            If Len(sType) = 0 Then Return Failure("INVALIDTYPE", "No entity type given")
             Dim sId As String = CStr(xValues.Value("Id", ""))
             If Len(sId) > 0 AndAlso Find(sType, New dbFilter("Id", sId)).Count > 0 Then Return Failure("EXISTS", sType & " " & sId & " already exists")
             Dim x As XmlElement = NewRow(sType, xValues)
