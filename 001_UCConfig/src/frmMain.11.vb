@@ -193,7 +193,7 @@ L1:
         Return True
     End Function
 
-    Private Sub lic_TextChanged(sender As Object, e As System.EventArgs) Handles licAddress.TextChanged, licCustomer.TextChanged, licTelephone.TextChanged, licContact.TextChanged, licSerial.TextChanged, licMaintName.TextChanged, licEmail.TextChanged, licCountry.SelectedIndexChanged
+    Private Sub lic_TextChanged(sender As Object, e As System.EventArgs) Handles licAddress.TextChanged, licCustomer.TextChanged, licTelephone.TextChanged, licContact.TextChanged, licSerial.TextChanged, licMaintName.TextChanged, licEmail.TextChanged, licCountry.SelectedIndexChanged, licAddress2.TextChanged, licPbxMac.TextChanged, licPostalcode.TextChanged, licProvince.TextChanged, licTown.TextChanged
         On Error GoTo L0
         GoTo L1
 L0:     DealError(Err.Description & "  @  btnLic_Click")

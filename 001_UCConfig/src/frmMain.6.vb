@@ -27,7 +27,7 @@ Partial Public Class frmMain
   secSave.Click, _
   archSave.Click, _
   advSave.Click, _
-  recSave.Click
+  recSave.Click, tapSave.Click
     ' Any runtime error is passed to DealError with this method's name, and Resume Next carries on
     ' with the following statement. A failing step therefore does not stop the rest of the save,
     ' the redraw or the wizard step.

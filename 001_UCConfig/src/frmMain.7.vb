@@ -8,7 +8,7 @@ Partial Public Class frmMain
 
 #Region "Control Change Events"
     '   Button changes
-    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles siteCancel.Click, pbxCancel.Click, extBack.Click, licBack.Click, matchCancel.Click, fedCancel.Click, archCancel.Click, ocsCancel.Click, recCancel.Click, adsCancel.Click, calCancel.Click, secCancel.Click, advCancel.Click, parCancel.Click, geoCancel.Click, onlineCancel.Click
+    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles siteCancel.Click, pbxCancel.Click, extBack.Click, licBack.Click, matchCancel.Click, fedCancel.Click, archCancel.Click, ocsCancel.Click, recCancel.Click, adsCancel.Click, calCancel.Click, secCancel.Click, advCancel.Click, parCancel.Click, geoCancel.Click, onlineCancel.Click, tapCancel.Click
         ' Any runtime error is reported through Common.DealError, and execution resumes at the
         ' statement after the one that failed.
         On Error GoTo site_error
@@ -56,7 +56,7 @@ site_next:
                     ItemClick("TAPIOPTIONS")
                 Case "LIC"
                     ItemClick("LICENSING")
-                    tapButtons.Enabled = False
+                    licButtons.Enabled = False
                 Case "PBX"
 
                     ItemClick("PBX:" & m_CurrentPageId)

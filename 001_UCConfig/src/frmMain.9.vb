@@ -123,9 +123,9 @@ oops:
     End Sub
 
     ''' <summary>
-    ''' There is no Handles clause, so this only runs if it is attached at runtime.
+    ''' Runs when a TAPI option check box changes.
     ''' </summary>
-    Private Sub tapi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tapi_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tapNumberName.CheckedChanged, tapRepresentTransfer.CheckedChanged
         ' Allow the save button...
         On Error GoTo oops
         bDirty = True
