@@ -28,19 +28,6 @@ Public Class DeploymentActivityTests
                    End Function
     End Sub
 
-    Private Shared Function All(c As Control) As List(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x))).ToList
-    End Function
-
-    Private Shared Function NewRow(sType As String, sValues As String) As String
-        Return gSession.dbCreate(sType, New dbValues(sValues)).Packet.Id
-    End Function
-
-    Private Shared Sub SelectRow(grd As DataGridView, sText As String)
-        grd.ClearSelection()
-        grd.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) Trim(CStr(c.Value)) = sText)).Selected = True
-    End Sub
-
     Private Shared Function Cells(grd As DataGridView) As String
         Return Join(grd.Rows.Cast(Of DataGridViewRow).Select(Function(r) Join(r.Cells.Cast(Of DataGridViewCell).Where(Function(c) c.OwningColumn.Visible).Select(Function(c) Trim(CStr(c.Value))).ToArray, "|")).ToArray, vbLf)
     End Function

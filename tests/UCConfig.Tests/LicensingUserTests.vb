@@ -20,16 +20,6 @@ Public Class LicensingUserTests
         End With
     End Sub
 
-    Private Shared Function Dialog(Of T As Form)() As T
-        Assert.True(Pump(Function() Application.OpenForms.OfType(Of T).Any))
-        Return Application.OpenForms.OfType(Of T).Single()
-    End Function
-
-    Private Shared Sub SelectRow(grd As DataGridView, sText As String)
-        grd.ClearSelection()
-        grd.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) Trim(CStr(c.Value)) = sText)).Selected = True
-    End Sub
-
     ' A registered server: the registration row with a serial (its check character is right), and a licence row the
     ' test writes without a valid hash.
     <Fact>
@@ -406,8 +396,4 @@ Public Class LicensingUserTests
         Assert.Empty(Stored("TENANT"))
         Assert.True(Pump(Function() gfrmMain.grdTenant.Rows.Count = 0))
     End Sub
-
-    Private Shared Function All(c As Control) As List(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x))).ToList
-    End Function
 End Class

@@ -36,17 +36,8 @@ Public Class ServicesTests
         Return pnl.Visible AndAlso pnl.Parent.Controls.GetChildIndex(pnl) = 0
     End Function
 
-    Private Shared Sub Raise(c As Control, sOn As String, e As EventArgs)
-        c.GetType.GetMethod(sOn, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
-    End Sub
-
     Private Shared Function Page(sId As String) As dbPacket
         Return Stored("SYSTEMPAGE").Single(Function(p) p.Id = sId)
-    End Function
-
-    Private Shared Function Dialog(Of T As frmEdit)() As T
-        Assert.True(Pump(Function() Application.OpenForms.OfType(Of T).Any))
-        Return Application.OpenForms.OfType(Of T).Single()
     End Function
 
     Private Shared Function LastLine(lst As ListBox) As String

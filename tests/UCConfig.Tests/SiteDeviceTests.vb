@@ -14,29 +14,9 @@ Public Class SiteDeviceTests
         Return Stored(sType).Single(Function(p) p.Id = sId)
     End Function
 
-    Private Shared Function NewRow(sType As String, sValues As String) As String
-        Return gSession.dbCreate(sType, New dbValues(sValues)).Packet.Id
-    End Function
-
     Private Shared Function Site(sId As String) As ctlSection
         Return gfrmMain.gEquipPanel.ItemPanel.Controls.OfType(Of ctlSection).SingleOrDefault(Function(s) CStr(s.Tag) = "Site:" & sId)
     End Function
-
-    ' The device dialog the program opened (modeless), once it shows.
-    Private Shared Function Dialog(Of T As frmEdit)() As T
-        Assert.True(Pump(Function() Application.OpenForms.OfType(Of T).Any))
-        Return Application.OpenForms.OfType(Of T).Single()
-    End Function
-
-    ' Raises a control's own event as Windows Forms would (OnDoubleClick, OnCellDoubleClick).
-    Private Shared Sub Raise(c As Control, sOn As String, e As EventArgs)
-        c.GetType.GetMethod(sOn, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
-    End Sub
-
-    Private Shared Sub SelectRow(grd As DataGridView, sShortName As String)
-        grd.ClearSelection()
-        grd.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) Trim(CStr(c.Value)) = sShortName)).Selected = True
-    End Sub
 
     <Fact>
     Public Sub SiteLicence_RefusesSecondSite()

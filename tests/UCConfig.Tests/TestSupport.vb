@@ -10,6 +10,9 @@ Imports UCConfig
 '  Modal forms (message boxes, dialogs) are handled by a timer: OnDialog(form) first when set (return True when handled),
 '    else the form is closed with Answer and its caption and text are added to Dialogs.
 '  Stored(type): the rows of that type in the data file as it is on disk.  Finish: closes the forms and session, deletes the files.
+'  NewRow(type, "Key=Value,..."): creates a row through the session, returns its Id.  Dialog(Of T): the form of that type once it shows.
+'  All(control): every control under it.  SelectRow(grid, text): selects the first row having a cell with that text.
+'  Raise(control, "OnX", e): raises a control's own event as Windows Forms would (OnDoubleClick, OnCellDoubleClick).
 Friend Module TestSupport
     Friend Dialogs As New List(Of String)
     Friend Answer As DialogResult = DialogResult.OK
@@ -73,6 +76,28 @@ Friend Module TestSupport
         x.Load(Environment.GetEnvironmentVariable("UCSERVER_DATA"))
         Return New dbPacket(x).SubPackets.Where(Function(p) String.Equals(p.Name, sType, StringComparison.OrdinalIgnoreCase)).ToList
     End Function
+
+    Friend Function NewRow(sType As String, sValues As String) As String
+        Return gSession.dbCreate(sType, New dbValues(sValues)).Packet.Id
+    End Function
+
+    Friend Function Dialog(Of T As Form)() As T
+        Assert.True(Pump(Function() Application.OpenForms.OfType(Of T).Any))
+        Return Application.OpenForms.OfType(Of T).Single()
+    End Function
+
+    Friend Function All(c As Control) As List(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x))).ToList
+    End Function
+
+    Friend Sub SelectRow(grd As DataGridView, sText As String)
+        grd.ClearSelection()
+        grd.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) Trim(CStr(c.Value)) = sText)).Selected = True
+    End Sub
+
+    Friend Sub Raise(c As Control, sOn As String, e As EventArgs)
+        c.GetType.GetMethod(sOn, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
+    End Sub
 
     Friend Sub Finish()
         For Each f In Application.OpenForms.Cast(Of Form).ToList

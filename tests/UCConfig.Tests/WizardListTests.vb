@@ -15,10 +15,6 @@ Public Class WizardListTests
         Next
     End Sub
 
-    Private Shared Sub NewRow(sType As String, sValues As String)
-        gSession.dbCreate(sType, New dbValues(sValues))
-    End Sub
-
     Private Shared Function Shown(grd As DataGridView) As String()
         Return grd.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) Trim(CStr(r.Cells(1).Value))).ToArray
     End Function
