@@ -19,12 +19,13 @@ Public Class UiLibraryTests
         If Len(sReport) > 0 Then
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() IO.File.WriteAllText(sReport, String.Join(vbLf, Dialogs))
             Start()
-            gfrmMain.mainLanguage.SelectedItem = gfrmMain.mainLanguage.Items.Cast(Of dbPacket).Single(Function(x) x.Id = "XX")
+            ' The three dictionaries shipped beside the program, after the picker's two fixed entries.
+            Assert.Equal({"English (US)", "French", "German"}, gfrmMain.mainLanguage.Items.Cast(Of dbPacket).Skip(2).Select(Function(x) CStr(x("Name"))).OrderBy(Function(n) n))
+            gfrmMain.mainLanguage.SelectedItem = gfrmMain.mainLanguage.Items.Cast(Of dbPacket).Single(Function(x) x.Id = "GERMAN")
             Return
         End If
         sReport = IO.Path.GetTempFileName()
         Dim sOld As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Language", "UC", "")
-        IO.File.WriteAllText(IO.Path.Combine(Base, "XX.dct"), sNotice & vbTab & "Neustart nötig." & vbLf, Text.Encoding.UTF8)
         Dim xRestart As Process = Nothing
         Try
             Dim p As New ProcessStartInfo(Process.GetCurrentProcess.MainModule.FileName, String.Format("""{0}"" ""{1}"" -noshadow -method UCConfig.Tests.UiLibraryTests.J09_ChangeLanguage", Environment.GetCommandLineArgs()(0), IO.Path.Combine(Base, "UCConfig.Tests.dll"))) With {.UseShellExecute = False}
@@ -33,8 +34,8 @@ Public Class UiLibraryTests
                 Assert.True(x.WaitForExit(60000))
             End Using
             ' The notice in the language in use and in the new one.
-            Assert.EndsWith(sNotice & vbNewLine & vbNewLine & "Neustart nötig.", IO.File.ReadAllText(sReport))
-            xRestart = Process.GetProcesses().FirstOrDefault(Function(x) ProcFile(x.Id, "cmdline").EndsWith(" -Language=XX"))
+            Assert.EndsWith(sNotice & vbNewLine & vbNewLine & "Zum Wechseln der Sprache muss das Programm neu starten. Es wird jetzt beendet.", IO.File.ReadAllText(sReport))
+            xRestart = Process.GetProcesses().FirstOrDefault(Function(x) ProcFile(x.Id, "cmdline").EndsWith(" -Language=GERMAN"))
             Assert.NotNull(xRestart)
             Assert.Contains("UCConfig.exe", ProcFile(xRestart.Id, "cmdline"))
         Finally
@@ -46,7 +47,6 @@ Public Class UiLibraryTests
                 IO.Directory.Delete(IO.Path.GetDirectoryName(sData), True)
             End If
             My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Language", "UC", If(sOld, ""))
-            IO.File.Delete(IO.Path.Combine(Base, "XX.dct"))
             IO.File.Delete(sReport)
         End Try
     End Sub
