@@ -43,11 +43,12 @@ Public Class WizardListTests
     <Fact>
     Public Sub J07_HostOpensOnePage()
         Prepare()
-        Assert.True(MdiHelper.Initialize())
+        ' The example host (examples/MdiHost) with its page.
+        Dim h As New MdiHost.frmHost("DEVICESDG")
+        h.Show()
+        Assert.Same(h, gfrmMain.MdiParent)
         NewRow("DEVICE", "ClassType=DG,ShortName=600,Name=Sales,EquipmentId=" & EP)
         NewRow("DEVICE", "ClassType=DV,ShortName=700,Name=Night,EquipmentId=10000000-1000-1000-1000-100000000c06")
-        gfrmMain = New frmMain
-        gfrmMain.ShowWizardPanel("DEVICESDG")
         Assert.True(gfrmMain.pnlFull.Visible)
         Assert.Same(gfrmMain.pnlFull, gfrmMain.pnlGroups2.Parent)
         Assert.Equal({"600"}, Shown(gfrmMain.grdDevice_DG))
