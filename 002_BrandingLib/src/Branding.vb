@@ -189,7 +189,7 @@ Public Class Branding
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
             Try
-                If Not rr.Equals(Nothing) Then
+                If rr IsNot Nothing Then
                     rr.Close()
                 End If
             Catch ex As Exception
@@ -379,7 +379,7 @@ Public Class Branding
 
     Public Function Unload() As dbResult Implements IBranding.Unload
 
-        If rr.Equals(Nothing) Then
+        If rr Is Nothing Then
             Return New dbResult("SUCCESS")
         Else
             Try

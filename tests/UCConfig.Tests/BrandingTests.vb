@@ -86,5 +86,7 @@ Public Class BrandingTests
         Assert.Null(b.GetPicture("x"))
         Assert.True(b.Unload().Success)
         b.Dispose()
+        ' Without a branding file there is nothing to release.
+        Assert.True(New Branding(Write() & "x").Unload().Success)
     End Sub
 End Class
