@@ -18,6 +18,8 @@ Public Class UiLibraryTests
         Dim sReport As String = Environment.GetEnvironmentVariable("UCCONFIG_J09")
         If Len(sReport) > 0 Then
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() IO.File.WriteAllText(sReport, String.Join(vbLf, Dialogs))
+            ' No language chosen yet (a user's own choice of German would make the pick a no-op).
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\Language", "UC", "")
             Start()
             ' The three dictionaries shipped beside the program, after the picker's two fixed entries.
             Assert.Equal({"English (US)", "French", "German"}, gfrmMain.mainLanguage.Items.Cast(Of dbPacket).Skip(2).Select(Function(x) CStr(x("Name"))).OrderBy(Function(n) n))
