@@ -125,7 +125,7 @@ ET:
                     ' listed as "Foo".
                     Dim s As String = Mid(sFile, InStr(sFile, "addin", vbTextCompare) + 5)
                     s = Strings.Left(s, InStr(s & ".", ".") - 1)
-                    xApp = New dbPacket("App", "Name=" & s & ",Filename=" & Replace(sFile, My.Application.Info.DirectoryPath & "\", ""))
+                    xApp = New dbPacket("App", "Name=" & s & ",Filename=" & IO.Path.GetFileName(sFile))
                     xApp.Value("Description") = s & " - not installed"
                     mScan.Append(xApp)
 
@@ -148,7 +148,7 @@ ET:
                             ' cannot be created are left out of the list.
                             Dim xObj As Interfaces.IDeviceContacts = CreateNetObjectFrom(sFile, ass.FullName)
                             If xObj Is Nothing Then Continue For
-                            xApp = New dbPacket("App", "Name=" & ass.FullName & ",Filename=" & Replace(sFile, My.Application.Info.DirectoryPath & "\", ""))
+                            xApp = New dbPacket("App", "Name=" & ass.FullName & ",Filename=" & IO.Path.GetFileName(sFile))
                             Dim s As String = xObj.GetProperty("Name")
                             If Len(s) = 0 Then s = ass.Name
                             xApp.Value("Description") = s
@@ -310,7 +310,7 @@ ET:
                 If mType Is Nothing Then
                     Dim s As String = Mid(sFile, InStr(sFile, "addin", vbTextCompare) + 5)
                     s = Strings.Left(s, InStr(s & ".", ".") - 1)
-                    xApp = New dbPacket("App", "Name=" & s & ",Filename=" & Replace(sFile, My.Application.Info.DirectoryPath & "\", ""))
+                    xApp = New dbPacket("App", "Name=" & s & ",Filename=" & IO.Path.GetFileName(sFile))
                     xApp.Value("Description") = s & " - not installed"
                     xScan.Append(xApp)
 
@@ -332,7 +332,7 @@ ET:
 
                             Dim xObj As Interfaces.IDeviceContacts = CreateNetObjectFrom(sFile, ass.FullName)
                             If xObj Is Nothing Then Continue For
-                            xApp = New dbPacket("App", "Name=" & ass.FullName & ",Filename=" & Replace(sFile, My.Application.Info.DirectoryPath & "\", ""))
+                            xApp = New dbPacket("App", "Name=" & ass.FullName & ",Filename=" & IO.Path.GetFileName(sFile))
                             Dim s As String = xObj.GetProperty("Name")
                             If Len(s) = 0 Then s = ass.Name
                             xApp.Value("Description") = s
