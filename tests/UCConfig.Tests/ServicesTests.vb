@@ -161,20 +161,24 @@ Public Class ServicesTests
         Assert.False(gfrmMain.geoButtons.Enabled)
     End Sub
 
-    ' No addin*.dll lies beside the program, so the connector list holds only "(Please select)".
+    ' The connector stand-in is offered; choosing it shows its option, which OK saves into the row's Configuration.
     <Fact>
     Public Sub J62_AddressBookConnectors()
+        Dim sAddin As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(editAB).Assembly.Location), "addinCsvContacts.dll")  ' beside the program (the runner shadow-copies it)
+        If Not IO.File.Exists(sAddin) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "addinCsvContacts.dll"), sAddin)
         Run("-beta")
         Open("AB", gfrmMain.pnlAB)
         gfrmMain.tsAddressBook.tsAdd.PerformClick()
         Dim f As editAB = Dialog(Of editAB)()
         Assert.True(Pump(Function() f.cmbType.Enabled))
-        Assert.Equal(1, f.cmbType.Items.Count)
+        Assert.Equal("(Please select)|CSV file", String.Join("|", f.cmbType.Items.Cast(Of Object)))
+        f.cmbType.SelectedIndex = 1
+        All(f.pnlCRMOptions).OfType(Of TextBox).Single().Text = "/data/contacts.csv"
         f.txtName.Text = "Contacts"
         f.cmbMode.SelectedIndex = 1
         f.OK_Button.PerformClick()
         Dim x As dbPacket = Stored("ADDRESSBOOK").Single()
-        Assert.Equal("Contacts|Cached", x("Name") & "|" & x("Mode"))
+        Assert.Equal("Contacts|Cached|CSV file|addinCsvContacts.dll|/data/contacts.csv", String.Join("|", {"Name", "Mode", "Type", "Filename", "Configuration\File"}.Select(Function(s) CStr(x(s)))))
         Assert.Equal(1, gfrmMain.grdAddressBook.Rows.Count)
     End Sub
 
