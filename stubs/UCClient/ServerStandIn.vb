@@ -8,6 +8,17 @@ Friend Module ServerStandIn
     Private ReadOnly mSessions As New List(Of Session)
     Private ReadOnly mLists As New List(Of Watch)
     Private ReadOnly mMonitors As New List(Of Watch)
+    ' Live-list and monitor events go out in order from one background thread, after the changing call has returned.
+    Private ReadOnly mEvents As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly mPoster As Threading.Tasks.Task = Threading.Tasks.Task.Factory.StartNew(Sub()
+                                                                                               For Each a In mEvents.GetConsumingEnumerable
+                                                                                                   Try
+                                                                                                       a()
+                                                                                                   Catch ex As Exception
+                                                                                                       Common.DealError(ex.Message & "  @  ServerStandIn event")
+                                                                                                   End Try
+                                                                                               Next
+                                                                                           End Sub, Threading.Tasks.TaskCreationOptions.LongRunning)
 
     ' A live list (List set) or a monitor (MonitorId set) of one session.
     Private Class Watch
@@ -88,20 +99,21 @@ Friend Module ServerStandIn
         Return New dbResult("FAILURE", sCode, sText)
     End Function
 
-    ' Tells the live lists and monitors that a row was added, changed (sChanges: the field names) or removed.
+    ' Tells the live lists and monitors that a row was added, changed (sChanges: the field names) or removed (queued, see mEvents).
     Private Sub Changed(sType As String, x As XmlElement, sChanges As String, bGone As Boolean)
-        Dim p As New dbPacket(x)
+        Dim p As New dbPacket(x), sId As String = p.Id
         For Each w In mLists.ToList
             If w.List.IsDisposed Then mLists.Remove(w)
             If w.List.IsDisposed OrElse Not String.Equals(w.Type, sType, StringComparison.OrdinalIgnoreCase) Then Continue For
             Dim bMatch As Boolean = Not bGone AndAlso (w.Filter Is Nothing OrElse w.Filter.Matches(p))
-            If bMatch AndAlso w.Ids.Contains(p.Id) Then
-                w.List.Update(Shape(x, w.Fields), sChanges)
+            Dim xRow As dbPacket = Shape(x, w.Fields)
+            If bMatch AndAlso w.Ids.Contains(sId) Then
+                mEvents.Add(Sub() w.List.Update(xRow, sChanges))
             ElseIf bMatch Then
-                w.Ids.Add(p.Id)
-                w.List.Add(Shape(x, w.Fields))
-            ElseIf w.Ids.Remove(p.Id) Then
-                w.List.Remove(p.Id)
+                w.Ids.Add(sId)
+                mEvents.Add(Sub() w.List.Add(xRow))
+            ElseIf w.Ids.Remove(sId) Then
+                mEvents.Add(Sub() w.List.Remove(sId))
             End If
         Next
         If bGone Then Exit Sub
@@ -111,7 +123,7 @@ Friend Module ServerStandIn
             Dim xEvent As New dbPacket(sType)
             xEvent.Id = p.Id
             xEvent.SubPacket("Values", True) = Shape(x, w.Fields)
-            w.Session.RaiseMonitor(w.MonitorId, "UPDATED", xEvent)
+            mEvents.Add(Sub() w.Session.RaiseMonitor(w.MonitorId, "UPDATED", xEvent))
         Next
     End Sub
 

@@ -52,7 +52,7 @@ Public Class Session
         If Not Connected() Then Return NotConnected()
         Return ServerStandIn.Read(sType, xFilter, xFields, xSorts, xOptions)
     End Function
-    ' With bMonitor the list stays live: Added/Updated/Removed are raised on the changing caller's thread.
+    ' With bMonitor the list stays live: Added/Updated/Removed come in order from the stand-in's event thread, after the changing call.
     Public Function dbGetEntities(sType As String, xFilter As dbFilter, xFields As dbFields, bMonitor As Boolean) As Entities
         If Not Connected() Then Return Nothing
         Return ServerStandIn.Live(Me, sType, xFilter, xFields, bMonitor)
@@ -61,7 +61,7 @@ Public Class Session
         If Not Connected() Then Return Nothing
         Return ServerStandIn.ReadEntity(sType, xFilter)
     End Function
-    ' AsyncMonitor(sMonitorId, "UPDATED", packet whose "Values" hold xFields) follows each change of a watched field.
+    ' AsyncMonitor(sMonitorId, "UPDATED", packet whose "Values" hold xFields) follows each change of a watched field, as list events do.
     Public Function dbMonitor(sType As String, sMonitorId As String, xFilter As dbFilter, xEvents As dbEvents, xFields As dbFields, x6 As Object) As dbResult
         If Not Connected() Then Return NotConnected()
         Return ServerStandIn.Monitor(Me, sType, sMonitorId, xFilter, xEvents, xFields)

@@ -40,8 +40,9 @@ Public Class LiveList
         Next
     End Sub
 
+    ' The list's events come from the session's event thread: the grid is filled on its own.
     Private Sub m_Entities_Changed() Handles m_Entities.Added, m_Entities.Removed, m_Entities.Updated
-        Fill()
+        If InvokeRequired Then BeginInvoke(New Action(AddressOf Fill)) Else Fill()
     End Sub
 End Class
 

@@ -112,7 +112,7 @@ Public Class DeploymentActivityTests
         gfrmMain.tsPackage_PC.tsRemove.PerformClick()
         Assert.EndsWith("Are you sure you want to delete these items?", Dialogs.Single())
         Assert.Equal("OA", Stored("PACKAGE").Single()("ShortName"))
-        Assert.DoesNotContain("Softphone", Cells(gfrmMain.grdPackage_PC))
+        Assert.True(Pump(Function() Not Cells(gfrmMain.grdPackage_PC).Contains("Softphone")))
     End Sub
 
     <Fact>
@@ -156,7 +156,7 @@ Public Class DeploymentActivityTests
         f.OK_Button.PerformClick()
         Dim x As dbPacket = Stored("USERPROFILE").Single(Function(p) p("Name") = "Profile based on Ann's settings")
         Assert.Equal({"", "3", "", ""}, {x("UserId"), x("Settings\Volume"), x("Settings\UserId"), x("Settings\Name")})
-        Assert.Contains("Profile based on Ann's settings", Cells(gfrmMain.grdUserProfile))
+        Assert.True(Pump(Function() Cells(gfrmMain.grdUserProfile).Contains("Profile based on Ann's settings")))
     End Sub
 
     <Fact>
@@ -171,7 +171,7 @@ Public Class DeploymentActivityTests
         SelectRow(gfrmMain.grdUserProfile, "Old")
         gfrmMain.tsUserProfile.tsRemove.PerformClick()
         Assert.Equal("New", Stored("USERPROFILE").Single()("Name"))
-        Assert.Equal("New", Cells(gfrmMain.grdUserProfile).Trim("|"c))
+        Assert.True(Pump(Function() Cells(gfrmMain.grdUserProfile).Trim("|"c) = "New"))
     End Sub
 
     <Fact>
@@ -185,7 +185,7 @@ Public Class DeploymentActivityTests
         Assert.Contains("Ann||", Cells(grd))
         Assert.Contains("|Dnd|", Cells(grd))
         gSession.dbSet("USER", New dbFilter("Id", sAnn), New dbValues("Availability=Holiday,DndState=0"))
-        Assert.Contains("|Off|", Cells(grd))
+        Assert.True(Pump(Function() Cells(grd).Contains("|Off|")))
         Assert.Contains("|Holiday", Cells(grd))
         ' A double-click on a row opens nothing and reports no error.
         Dim xErr As New IO.StringWriter, xOld As IO.TextWriter = Console.Error

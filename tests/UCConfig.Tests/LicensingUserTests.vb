@@ -178,25 +178,29 @@ Public Class LicensingUserTests
         Assert.False(gfrmMain.tapButtons.Enabled)
     End Sub
 
-    ' Saving an extension marked "Don't monitor" in the service-check layout posts the release; a loopback proxy refuses it.
+    ' Saving an extension marked "Don't monitor" in the service-check layout posts the release, and so does removing
+    ' extensions (one for each); a loopback proxy refuses each.
     <Fact>
     Public Sub J24_ServiceRelease()
         Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
         l.Start()
-        Dim sRequest As String = Nothing
-        Dim t = Threading.Tasks.Task.Run(Sub()
-                                             Using c = l.AcceptTcpClient(), s = c.GetStream(), r As New IO.StreamReader(s)
-                                                 sRequest = r.ReadLine()
-                                                 Dim b = Text.Encoding.ASCII.GetBytes("HTTP/1.1 403 Forbidden" & vbCrLf & "Content-Length: 0" & vbCrLf & vbCrLf)
-                                                 s.Write(b, 0, b.Length)
-                                             End Using
-                                         End Sub)
+        Dim lRequests As New Concurrent.ConcurrentQueue(Of String)
+        Threading.Tasks.Task.Run(Sub()
+                                     Do
+                                         Using c = l.AcceptTcpClient(), s = c.GetStream(), r As New IO.StreamReader(s)
+                                             lRequests.Enqueue(r.ReadLine())
+                                             Dim b = Text.Encoding.ASCII.GetBytes("HTTP/1.1 403 Forbidden" & vbCrLf & "Content-Length: 0" & vbCrLf & vbCrLf)
+                                             s.Write(b, 0, b.Length)
+                                         End Using
+                                     Loop
+                                 End Sub)
         Dim oProxy As IWebProxy = WebRequest.DefaultWebProxy
         Try
             WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(l.LocalEndpoint, IPEndPoint).Port)
             Start("CONFIGSECTIONS=TAPI", "NoWizard=1", "Licensing=SERVICECHECK")
             Const EP As String = "c4a7e1d0-3b6f-4e28-8f51-9d2a6b7c0e13"
             gSession.dbCreate("DEVICE", New dbValues("ClassType=DE,ShortName=201,Name=Ext 201,UserId=user201,EquipmentId=" & EP))
+            gSession.dbCreate("DEVICE", New dbValues("ClassType=DE,ShortName=202,Name=Ext 202,UserId=user202,EquipmentId=" & EP))
             gfrmMain.tapiSerial.Text = "AAAAAAAQ"
             gfrmMain.ItemClick("DevicesDE:" & EP)
             SelectRow(gfrmMain.grdDevice_DE, "201")
@@ -205,10 +209,13 @@ Public Class LicensingUserTests
             Assert.Equal("user201", d.txtUserId.Text)
             d.chkDontMonitor.CheckState = CheckState.Checked
             d.OK_Button.PerformClick()
-            Assert.True(t.Wait(20000))
-            Assert.Equal("CONNECT www.service-host.example:443 HTTP/1.1", sRequest)
+            Assert.Equal({"CONNECT www.service-host.example:443 HTTP/1.1"}, lRequests)
             Assert.True(d.IsDisposed)
             Assert.Empty(Dialogs)
+            gfrmMain.grdDevice_DE.SelectAll()
+            gfrmMain.tsDevice_DE.tsRemove.PerformClick()
+            Assert.Empty(Stored("DEVICE"))
+            Assert.Equal(3, lRequests.Count)
         Finally
             WebRequest.DefaultWebProxy = oProxy
             l.Stop()

@@ -56,12 +56,13 @@ Public Class OwnFormsTests
         gfrmMain.tsPolicy.tsAdd.PerformClick()
         Save(Of editPolicy)("txtName=Staff")
         Assert.Equal("Staff", Stored("POLICY").Single()("Name"))
+        Assert.True(Pump(Function() gfrmMain.grdPolicy.Rows.Count = 1))
         gfrmMain.grdPolicy.Rows(0).Selected = True
         gfrmMain.tsPolicy.tsEdit.PerformClick()
         Assert.Equal("Staff", Application.OpenForms.OfType(Of editPolicy).Single().txtName.Text)
         Save(Of editPolicy)("txtName=Managers")
         Assert.Equal("Managers", Stored("POLICY").Single()("Name"))
-        Assert.Equal("Managers", Names(gfrmMain.grdPolicy))
+        Assert.True(Pump(Function() Names(gfrmMain.grdPolicy) = "Managers"))
     End Sub
 
     <Fact>
@@ -71,7 +72,7 @@ Public Class OwnFormsTests
         Assert.True(gfrmMain.pnlGroups.Visible)
         gfrmMain.tsGroup.tsAdd.PerformClick()
         Save(Of editGroup)("txtShortName=SAL", "txtName=Sales")
-        Assert.Equal("Sales", Names(gfrmMain.grdGroup))
+        Assert.True(Pump(Function() Names(gfrmMain.grdGroup) = "Sales"))
         ' The new group is a department that the user and device dialogs offer.
         Assert.Equal("Sales", gDepartments.Cast(Of dbPacket).Single()("Name"))
     End Sub
@@ -107,7 +108,7 @@ Public Class OwnFormsTests
         Save(Of editGeoLocation)("txtName=Office", "txtWifi=HQ", "txtLatitude=51.5", "txtLongitude=-0.12", "txtRadius=200")
         Dim x As dbPacket = Stored("GEOLOCATION").Single()
         Assert.Equal("Office|HQ|51.5|-0.12|200", String.Join("|", {"Name", "Wifi", "Latitude", "Longitude", "Radius"}.Select(Function(s) CStr(x(s)))))
-        Assert.Equal("Office", Names(gfrmMain.grdGeoLocation))
+        Assert.True(Pump(Function() Names(gfrmMain.grdGeoLocation) = "Office"))
     End Sub
 
     <Fact>
@@ -117,7 +118,7 @@ Public Class OwnFormsTests
         gfrmMain.tsRule.tsAdd.PerformClick()
         Save(Of editRule)("txtName=Night", "txtType=Divert")
         Assert.Equal("Divert", Stored("RULE").Single()("Type"))
-        Assert.Equal("Night", Names(gfrmMain.grdRule))
+        Assert.True(Pump(Function() Names(gfrmMain.grdRule) = "Night"))
     End Sub
 
     <Fact>
@@ -140,6 +141,6 @@ Public Class OwnFormsTests
         gfrmMain.tsComputer_PM.tsAdd.PerformClick()
         Save(Of editComputerPM)("txtShortName=0770", "txtName=Sales phone")
         Assert.Equal("PM|Sales phone", Stored("COMPUTER").Select(Function(x) x("ClassType") & "|" & x("Name")).Single())
-        Assert.Equal("Sales phone", Names(gfrmMain.grdComputer_PM))
+        Assert.True(Pump(Function() Names(gfrmMain.grdComputer_PM) = "Sales phone"))
     End Sub
 End Class

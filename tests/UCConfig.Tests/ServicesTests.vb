@@ -86,7 +86,7 @@ Public Class ServicesTests
         Assert.Equal("ONLINE", gfrmMain.adStatus.Text)
         gfrmMain.adForceNow.PerformClick()
         Assert.StartsWith("RefreshUsers requested", CStr(Page("USERSYNC")("Text")))
-        Assert.EndsWith(CStr(Page("USERSYNC")("Text")), LastLine(gfrmMain.adLog))
+        Assert.True(Pump(Function() LastLine(gfrmMain.adLog).EndsWith(CStr(Page("USERSYNC")("Text")))))
     End Sub
 
     <Fact>
@@ -110,7 +110,7 @@ Public Class ServicesTests
         Open("Calendar", gfrmMain.pnlCalendar)
         gfrmMain.calForceNow.PerformClick()
         Assert.StartsWith("RefreshAvailability requested", CStr(Page("CALENDAR")("Text")))
-        Assert.EndsWith(CStr(Page("CALENDAR")("Text")), LastLine(gfrmMain.calLog))
+        Assert.True(Pump(Function() LastLine(gfrmMain.calLog).EndsWith(CStr(Page("CALENDAR")("Text")))))
     End Sub
 
     <Fact>
@@ -138,11 +138,11 @@ Public Class ServicesTests
         f.OK_Button.PerformClick()
         Dim x As dbPacket = Stored("FEDERATION").Single()
         Assert.Equal("FEDERATIONDOMAIN|Block|No|spam.example.test|", String.Join("|", {"Type", "Mode", "Trusted", "Domain", "Server"}.Select(Function(s) CStr(x(s)))))
-        Assert.Equal(1, gfrmMain.grdFederation.Rows.Count)
+        Assert.True(Pump(Function() gfrmMain.grdFederation.Rows.Count = 1))
         gfrmMain.grdFederation.Rows(0).Selected = True
         gfrmMain.tsFederation.tsRemove.PerformClick()
         Assert.Empty(Stored("FEDERATION"))
-        Assert.Equal(0, gfrmMain.grdFederation.Rows.Count)
+        Assert.True(Pump(Function() gfrmMain.grdFederation.Rows.Count = 0))
     End Sub
 
     <Fact>
@@ -175,7 +175,7 @@ Public Class ServicesTests
         f.OK_Button.PerformClick()
         Dim x As dbPacket = Stored("ADDRESSBOOK").Single()
         Assert.Equal("Contacts|Cached", x("Name") & "|" & x("Mode"))
-        Assert.Equal(1, gfrmMain.grdAddressBook.Rows.Count)
+        Assert.True(Pump(Function() gfrmMain.grdAddressBook.Rows.Count = 1))
     End Sub
 
     <Fact>
@@ -230,7 +230,7 @@ Public Class ServicesTests
         f.OK_Button.PerformClick()
         Dim x As dbPacket = Stored("CHANNEL").Single()
         Assert.Equal("Channel trunk matching|1-4|801-804|True", String.Join("|", {"Type", "Channels", "Trunks", "Exact"}.Select(Function(s) CStr(x(s)))))
-        Assert.Equal(1, gfrmMain.grdChannel.Rows.Count)
+        Assert.True(Pump(Function() gfrmMain.grdChannel.Rows.Count = 1))
         gfrmMain.grdChannel.Rows(0).Selected = True
         gfrmMain.tsMatching.tsRemove.PerformClick()
         Assert.Empty(Stored("CHANNEL"))
@@ -300,7 +300,7 @@ Public Class ServicesTests
         Dim x As dbPacket = Page("PARTNERGATEWAY")
         Assert.Equal("1|^(\d+)$|ext$1|http://127.0.0.1:47912/switch", String.Join("|", {"Active", "UserIdMatch", "UserIdReplace", "CdcSwitchWebServiceUrl"}.Select(Function(s) CStr(x(s)))))
         gSession.dbSet("SYSTEMPAGE", New dbFilter("Id", "PARTNERGATEWAY"), New dbValues("State=ONLINE,Text=Gateway connected"))
-        Assert.Equal("ONLINE", gfrmMain.parStatus.Text)
+        Assert.True(Pump(Function() gfrmMain.parStatus.Text = "ONLINE"))
         Assert.EndsWith("Gateway connected", LastLine(gfrmMain.parLog))
     End Sub
 

@@ -96,10 +96,10 @@ Public Class SiteDeviceTests
         Assert.Equal("Start", gfrmMain.pbxStopStart.Text.Replace("&", ""))
         gfrmMain.pbxStopStart.PerformClick()
         Assert.Equal("ONLINE", Row("EQUIPMENT", EP)("State"))
-        Assert.Equal("Stop", gfrmMain.pbxStopStart.Text.Replace("&", ""))
+        Assert.True(Pump(Function() gfrmMain.pbxStopStart.Text.Replace("&", "") = "Stop"))
         gfrmMain.pbxStopStart.PerformClick()
         Assert.Equal("OFFLINE", Row("EQUIPMENT", EP)("State"))
-        Assert.Equal("OFFLINE", gfrmMain.pbxStatus.Text)
+        Assert.True(Pump(Function() gfrmMain.pbxStatus.Text = "OFFLINE"))
     End Sub
 
     <Fact>
@@ -120,9 +120,10 @@ Public Class SiteDeviceTests
         Start("NoWizard=1")
         gfrmMain.ItemClick("PBX:" & EP)
         gfrmMain.pbxStopStart.PerformClick()
+        Assert.True(Pump(Function() gfrmMain.pbxBtnForceDir.Enabled))
         gfrmMain.pbxBtnForceDir.PerformClick()
         Assert.StartsWith("Directory download requested", Row("EQUIPMENT", EP)("Text"))
-        Assert.Contains("Directory download requested", CStr(gfrmMain.pbxLog.Items(gfrmMain.pbxLog.Items.Count - 1)))
+        Assert.True(Pump(Function() CStr(gfrmMain.pbxLog.Items(gfrmMain.pbxLog.Items.Count - 1)).Contains("Directory download requested")))
     End Sub
 
     ' Domain and the AA box alone enable Save; Cancel reloads the stored values.
@@ -170,7 +171,7 @@ Public Class SiteDeviceTests
         Assert.Equal("Start", gfrmMain.recStopStart.Text.Replace("&", ""))
         gfrmMain.recStopStart.PerformClick()
         Assert.Equal("ONLINE", Row("EQUIPMENT", sId)("State"))
-        Assert.Equal("Stop", gfrmMain.recStopStart.Text.Replace("&", ""))
+        Assert.True(Pump(Function() gfrmMain.recStopStart.Text.Replace("&", "") = "Stop"))
         gfrmMain.recStopStart.PerformClick()
         Assert.Equal("OFFLINE", Row("EQUIPMENT", sId)("State"))
     End Sub
@@ -289,7 +290,8 @@ Public Class SiteDeviceTests
         gfrmMain.tsDevice_DF.tsRemove.PerformClick()
         Assert.EndsWith("Are you sure you want to delete these items?", Dialogs.Single())
         Assert.Equal(sKeep, Stored("DEVICE").Single().Id)
-        Assert.Equal("*9", Trim(CStr(gfrmMain.grdDevice_DF.Rows.Cast(Of DataGridViewRow).Single().Cells(1).Value)))
+        Assert.True(Pump(Function() gfrmMain.grdDevice_DF.Rows.Count = 1))
+        Assert.Equal("*9", Trim(CStr(gfrmMain.grdDevice_DF.Rows(0).Cells(1).Value)))
     End Sub
 
     <Fact>

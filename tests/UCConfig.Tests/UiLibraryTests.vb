@@ -63,6 +63,7 @@ Public Class UiLibraryTests
         gfrmMain.ItemClick("Calls")
         gSession.dbCreate("CallConnection", New dbValues("Caller=202,Called=302"))
         ' The row in the data before the page opened, and the one added while it shows.
+        Assert.True(Pump(Function() gfrmMain.lstCalls.Grid.Rows.Count = 2))
         Assert.Equal({"201", "202"}, gfrmMain.lstCalls.Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Caller").Value)))
     End Sub
 
