@@ -33,24 +33,21 @@ Friend Module ServerStandIn
         Return If(String.IsNullOrEmpty(s), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UCServer.xml"), s)
     End Function
 
-    ' Reads the data file when it is another one or changed since it was read or written.
-    Private Sub Load()
-        Dim sPath As String = DataPath()
-        Dim dStamp As Date = If(File.Exists(sPath), File.GetLastWriteTimeUtc(sPath), Date.MinValue)
-        If mDoc IsNot Nothing AndAlso sPath = mPath AndAlso dStamp = mStamp Then Exit Sub
-        mDoc = New XmlDocument
-        If File.Exists(sPath) Then mDoc.Load(sPath) Else mDoc.LoadXml("<UCServer/>")
-        mPath = sPath
-        mStamp = dStamp
-        mLists.Clear()
-        mMonitors.Clear()
-        For Each x In Rows("SESSION")
-            x.ParentNode.RemoveChild(x)
-        Next
-        For Each s In mSessions
-            s.RowId = ""
-        Next
-        mSessions.Clear()
+    ' Reads the data file when it is another one or changed since it was read or written (by another client);
+    ' a session of this process whose row is gone is told DISCONNECTED. Each call of a connected session comes here first.
+    Friend Sub Load()
+        SyncLock mLock
+            Dim sPath As String = DataPath()
+            Dim dStamp As Date = If(File.Exists(sPath), File.GetLastWriteTimeUtc(sPath), Date.MinValue)
+            If mDoc IsNot Nothing AndAlso sPath = mPath AndAlso dStamp = mStamp Then Exit Sub
+            mDoc = New XmlDocument
+            If File.Exists(sPath) Then mDoc.Load(sPath) Else mDoc.LoadXml("<UCServer/>")
+            mPath = sPath
+            mStamp = dStamp
+            For Each s In mSessions.Where(Function(x) Find("SESSION", New dbFilter("Id", x.RowId)).Count = 0).ToList
+                Dropped(s)
+            Next
+        End SyncLock
     End Sub
 
     Private Sub Save()
@@ -154,7 +151,9 @@ Friend Module ServerStandIn
         Return x
     End Function
 
+    ' The stand-in is this machine's server: any other server name fails as a connect to an unknown host does.
     Friend Function Connect(s As Session, sServer As String, sProduct As String) As dbResult
+        If Not {"", ".", "local", "localhost", "127.0.0.1", Environment.MachineName}.Contains(sServer, StringComparer.OrdinalIgnoreCase) Then Return Failure("NOTAVAILABLE", New Net.Sockets.SocketException(11001).Message)
         SyncLock mLock
             Load()
             If mSessions.Contains(s) Then Disconnect(s)
@@ -174,9 +173,17 @@ Friend Module ServerStandIn
         End SyncLock
     End Function
 
+    ' A session the server ended is told DISCONNECTED.
+    Private Sub Dropped(s As Session)
+        Dim sId As String = s.RowId
+        Disconnect(s)
+        s.RaiseDisconnected(New dbPacket("SESSION", "Id=" & sId))
+    End Sub
+
     ' Ends the session: its row, live lists and monitors go.
     Friend Sub Disconnect(s As Session)
         SyncLock mLock
+            Load()
             If Not mSessions.Remove(s) Then Exit Sub
             mLists.RemoveAll(Function(w) w.Session Is s)
             mMonitors.RemoveAll(Function(w) w.Session Is s)
@@ -300,8 +307,7 @@ Friend Module ServerStandIn
                 Case "SESSION.RESET"
                     Dim xTarget As Session = mSessions.FirstOrDefault(Function(x) String.Equals(x.RowId, sId, StringComparison.OrdinalIgnoreCase))
                     If xTarget Is Nothing Then Return Delete("SESSION", New dbFilter("Id", sId))
-                    Disconnect(xTarget)
-                    xTarget.RaiseDisconnected(New dbPacket("SESSION", "Id=" & sId))
+                    Dropped(xTarget)
                     Return New dbResult("SUCCESS")
                 Case "EQUIPMENT.DIRECTORY"
                     Return Write(sType, New dbFilter("Id", sId), New dbPacket("Values", "Text=Directory download requested at " & Now.ToString("HH:mm:ss")), Nothing)

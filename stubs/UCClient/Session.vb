@@ -7,7 +7,7 @@ Public Class Session
     ' The Id of this session's SESSION row; empty while not connected.
     Friend RowId As String = ""
 
-    ' Any server name connects to the stand-in; with a request id the answer also comes as AsyncResponse from a pool thread.
+    ' This machine's names connect to the stand-in, others fail (ServerStandIn.Connect); with a request id the answer also comes as AsyncResponse from a pool thread.
     Public Sub AutoConnect(sServer As String, sProduct As String, s3 As String, s4 As String, s5 As String, sRequestId As String)
         Respond(sRequestId, ServerStandIn.Connect(Me, sServer, sProduct))
     End Sub
@@ -30,6 +30,7 @@ Public Class Session
     End Sub
 
     Private Function Connected() As Boolean
+        ServerStandIn.Load()
         Return Len(RowId) > 0
     End Function
     Private Shared Function NotConnected() As dbResult

@@ -201,7 +201,15 @@ Public Class DeploymentActivityTests
     <Fact>
     Public Sub J86_WatchAndResetSession()
         Start("NoWizard=1")
+        ' Another program's session, as it writes it into the same data file; Reset removes it.
+        Dim sFile As String = Environment.GetEnvironmentVariable("UCSERVER_DATA")
+        IO.File.WriteAllText(sFile, IO.File.ReadAllText(sFile).Replace("</UCServer>", "<SESSION><Id>s2</Id><Start>2026-01-05 09:00:00</Start><Host>PC2</Host><Application>Other client</Application></SESSION></UCServer>"))
         gfrmMain.ItemClick("Sessions")
+        Assert.Contains("|Other client|", Cells(gfrmMain.grdSession))
+        SelectRow(gfrmMain.grdSession, "Other client")
+        gfrmMain.tsSession.tsTask1.PerformClick()
+        Assert.Equal(gProductName, Stored("SESSION").Single()("Application"))
+        Assert.True(Pump(Function() gfrmMain.grdSession.Rows.Count = 1))
         Assert.Contains("|" & gProductName & "|", Cells(gfrmMain.grdSession))
         gfrmMain.grdSession.Rows(0).Selected = True
         gfrmMain.tsSession.tsTask1.PerformClick()

@@ -8,8 +8,29 @@ Public Class StartTests
         Finish()
     End Sub
 
+    ' Runs the test again in a child runner with UCCONFIG_<sJob> set, for a start that ends the process (End); gives its output.
+    Private Shared Function Child(sJob As String, sMethod As String) As String
+        Dim p As New ProcessStartInfo(Process.GetCurrentProcess.MainModule.FileName, String.Format("""{0}"" ""{1}"" -method UCConfig.Tests.StartTests.{2}", Environment.GetCommandLineArgs()(0), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UCConfig.Tests.dll"), sMethod)) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        p.EnvironmentVariables("UCCONFIG_" & sJob) = "1"
+        Using x As Process = Process.Start(p)
+            Dim sOut As String = x.StandardOutput.ReadToEnd
+            x.WaitForExit()
+            Assert.True(x.ExitCode = 0, p.FileName & " " & p.Arguments & vbLf & sOut)
+            Return sOut
+        End Using
+    End Function
+
+    ' A named server that isn't this machine is refused with the program's message, and the program ends (child runner).
     <Fact>
     Public Sub J01_StartAndConnect()
+        If Environment.GetEnvironmentVariable("UCCONFIG_J01") = "1" Then
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Console.WriteLine(String.Join(vbLf, Dialogs))
+            Prepare()
+            gMdiCommand = "otherhost -noservice"
+            Call New frmLoad().Show()
+            Environment.Exit(3)
+        End If
+        Assert.Contains("Could not connect to server: otherhost", Child("J01", "J01_StartAndConnect"))
         Start()
         Assert.Equal(gProductName, gfrmMain.Text)
         Assert.Equal(gProductName, Stored("SESSION").Single()("Application"))
@@ -22,13 +43,24 @@ Public Class StartTests
     Public Sub J03_ConnectByTypedAddress()
         Launch("ConfigSpecial=WIZARD", "ConfigCaption=Tapi setup")
         Assert.True(gfrmLoad.pnlTapi.Visible)
+        Dim iAnswers As Integer, h As Session.AsyncResponseEventHandler = Sub(s, r) iAnswers += 1
+        AddHandler gSession.AsyncResponse, h
+        ' A server that isn't this machine is refused with the program's message, and a retry is queued.
+        gfrmLoad.txtServer.Text = "otherhost"
+        gfrmLoad.btnConnect.PerformClick()
+        Assert.True(Pump(Function() Dialogs.Count > 0))
+        Assert.Contains("Could not connect to server: otherhost", Dialogs.Single())
         gfrmLoad.txtServer.Text = "local"
         gfrmLoad.btnConnect.PerformClick()
         Assert.True(Pump(Function() gfrmMain.Visible))
         Assert.Equal("TCP 127.0.0.1", Stored("SESSION").Single()("Transport"))
+        ' The retry connects too, to the server now named.
+        Assert.True(Pump(Function() iAnswers = 3))
+        RemoveHandler gSession.AsyncResponse, h
+        Assert.Single(Dialogs)
     End Sub
 
-    ' Cancel ends the process (End), so a child runner runs this test again with UCCONFIG_J04 set; End leaves no summary.
+    ' Cancel ends the process (End), so a child runner runs this test again; End leaves no summary.
     <Fact>
     Public Sub J04_CancelConnecting()
         If Environment.GetEnvironmentVariable("UCCONFIG_J04") = "1" Then
@@ -37,14 +69,7 @@ Public Class StartTests
             gfrmLoad.btnClose.PerformClick()
             Environment.Exit(3)
         End If
-        Dim p As New ProcessStartInfo(Process.GetCurrentProcess.MainModule.FileName, String.Format("""{0}"" ""{1}"" -method UCConfig.Tests.StartTests.J04_CancelConnecting", Environment.GetCommandLineArgs()(0), IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UCConfig.Tests.dll"))) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        p.EnvironmentVariables("UCCONFIG_J04") = "1"
-        Using x As Process = Process.Start(p)
-            Dim sOut As String = x.StandardOutput.ReadToEnd
-            x.WaitForExit()
-            Assert.True(x.ExitCode = 0, p.FileName & " " & p.Arguments & vbLf & sOut)
-            Assert.DoesNotContain("SUMMARY", sOut)
-        End Using
+        Assert.DoesNotContain("SUMMARY", Child("J04", "J04_CancelConnecting"))
     End Sub
 
     <Fact>
@@ -56,12 +81,22 @@ Public Class StartTests
         Assert.Equal(gProductName & ": Disconnected", gfrmMain.Text)
         Assert.EndsWith("Connection to the server has been lost.", Dialogs.Single())
         Assert.Empty(Stored("SESSION"))
+        ' Connected again; another program on the same data file resets this session (its row goes): the next call is told.
+        gSession.AutoConnectService("", gProductName, "SVC", "")
+        Dim sFile As String = Environment.GetEnvironmentVariable("UCSERVER_DATA"), x As New Xml.XmlDocument
+        x.Load(sFile)
+        x.DocumentElement.RemoveChild(x.DocumentElement("SESSION"))
+        x.Save(sFile)
+        gfrmMain.ItemClick("Sessions")
+        Assert.True(Pump(Function() Dialogs.Count = 2))
+        Assert.EndsWith("Connection to the server has been lost.", Dialogs(1))
     End Sub
 
     <Fact>
     Public Sub J06_HostEntry()
         Prepare()
-        Assert.True(MdiHelper.Initialize())
+        ' frmLoad_Load appends the runner's command line, whose first word (the test dll) would name the server.
+        Assert.True(MdiHelper.Initialize(" -noservice", ""))
         Assert.Null(gfrmMain)
         Assert.Single(Stored("SESSION"))
     End Sub

@@ -43,7 +43,8 @@ Public Class WizardListTests
     <Fact>
     Public Sub J07_HostOpensOnePage()
         Prepare()
-        Assert.True(MdiHelper.Initialize())
+        ' frmLoad_Load appends the runner's command line, whose first word (the test dll) would name the server.
+        Assert.True(MdiHelper.Initialize(" -noservice", ""))
         NewRow("DEVICE", "ClassType=DG,ShortName=600,Name=Sales,EquipmentId=" & EP)
         NewRow("DEVICE", "ClassType=DV,ShortName=700,Name=Night,EquipmentId=10000000-1000-1000-1000-100000000c06")
         gfrmMain = New frmMain
