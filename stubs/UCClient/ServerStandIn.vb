@@ -125,8 +125,16 @@ Friend Module ServerStandIn
     End Sub
 
     ' Writes each top-level value of xValues into the row (a sub-tree replaces the field's sub-tree); gives the changed names.
+    ' A user profile keeps the values it is sent under Settings, beside its own Id, UserId and Name.
     Private Function Apply(x As XmlElement, xValues As dbPacket, bKeepId As Boolean) As String
         Dim l As New List(Of String)
+        If UCase(x.LocalName) = "USERPROFILE" Then
+            xValues = xValues.Clone
+            For Each v In xValues.SubPackets.Where(Function(c) Array.IndexOf({"ID", "USERID", "NAME", "SETTINGS"}, UCase(c.Name)) < 0)
+                v.RemoveFromParent()
+                xValues.SubPacket("Settings", True).Append(v)
+            Next
+        End If
         For Each v In dbPacket.Elements(xValues.XmlElement)
             Dim sName As String = XmlConvert.DecodeName(v.LocalName)
             If bKeepId AndAlso String.Equals(sName, "Id", StringComparison.OrdinalIgnoreCase) Then Continue For
@@ -200,13 +208,11 @@ Friend Module ServerStandIn
         SyncLock mLock
             Dim l As List(Of dbPacket) = Find(sType, xFilter).Select(Function(x) Shape(x, xFields)).ToList
             If xOptions IsNot Nothing AndAlso xOptions.Has("MergeValues") AndAlso l.Count > 1 Then
-                ' The first row becomes the merge of all: a field whose value differs between the rows is left empty.
-                Dim xMerged As dbPacket = l(0).Clone
-                For Each v In dbPacket.Elements(xMerged.XmlElement)
-                    Dim sName As String = XmlConvert.DecodeName(v.LocalName)
-                    If l.Any(Function(p) p.XmlElement(sName) Is Nothing OrElse p.XmlElement(sName).InnerXml <> v.InnerXml) Then v.InnerXml = ""
+                ' The first row becomes the merge of all: where the rows differ it keeps its own value (the edit dialogs need
+                ' a short name; a save writes only the changed fields to every row), and it gains fields only others have.
+                For Each p In l.Skip(1)
+                    l(0).Merge(p, False)
                 Next
-                l(0) = xMerged
             End If
             Dim r As dbResult = Result(l)
             If xSorts IsNot Nothing Then

@@ -279,6 +279,17 @@ Public Class LicensingUserTests
         Dim x As dbPacket = Stored("USER").Single()
         Assert.Equal({"Jane Smith", "0711"}, {x("Name"), x("Mobile")})
         Assert.True(Pump(Function() gfrmMain.grdUser.Rows(0).Cells.Cast(Of DataGridViewCell).Any(Function(c) Trim(CStr(c.Value)) = "Jane Smith")))
+        ' Two users edited together: the changed department is saved to both.
+        gSession.dbCreate("USER", New dbValues("ClassType=UU,ShortName=jbloggs,Name=Joe Bloggs"))
+        Assert.True(Pump(Function() gfrmMain.grdUser.Rows.Count = 2))
+        gfrmMain.grdUser.SelectAll()
+        gfrmMain.tsUser.tsEdit.PerformClick()
+        d = Dialog(Of editUser)()
+        Assert.Equal("Edit: 2 entries", d.Text)
+        d.cmbDepartment.Text = "Sales"
+        d.OK_Button.PerformClick()
+        Assert.True(d.IsDisposed)
+        Assert.Equal({"Sales", "Sales"}, Stored("USER").Select(Function(u) CStr(u("Department"))))
     End Sub
 
     ' The file picker is answered with a picture the test writes; the photo is saved at once and the dialog stays open.
@@ -338,7 +349,12 @@ Public Class LicensingUserTests
                    End Function
         gfrmMain.tsUser.tsTask1.PerformClick()
         Dim x As dbPacket = Stored("USERPROFILE").Single(Function(p) p("UserId") = sUser)
-        Assert.Equal({"5", "User profile: " & CStr(gfrmMain.grdUser.Rows(0).Cells(2).Value)}, {x("Volume"), x("Name")})
+        Assert.Equal({"5", "User profile: " & CStr(gfrmMain.grdUser.Rows(0).Cells(2).Value)}, {x("Settings\Volume"), x("Name")})
+        ' The user's profile editor shows the sent settings.
+        gfrmMain.ItemClick("UserProfiles")
+        SelectRow(gfrmMain.grdUserProfile, "User profile: Jane Doe")
+        gfrmMain.tsUserProfile.tsEdit.PerformClick()
+        Assert.Equal({"Volume=5"}, Dialog(Of editUserProfile)().tvwSettings.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
     End Sub
 
     ' No Tenant licence: Add on the Tenant page is refused and no dialog opens.

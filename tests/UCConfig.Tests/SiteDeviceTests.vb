@@ -258,6 +258,16 @@ Public Class SiteDeviceTests
         f.OK_Button.PerformClick()
         Assert.Equal("Car park", Row("DEVICE", sId)("Name"))
         Assert.True(Pump(Function() Trim(CStr(gfrmMain.grdDevice_DP.Rows(0).Cells(2).Value)) = "Car park"))
+        ' Two parks edited together: the changed department is saved to both.
+        NewRow("DEVICE", "ClassType=DP,ShortName=71,Name=Park 71,EquipmentId=" & EP)
+        Assert.True(Pump(Function() gfrmMain.grdDevice_DP.Rows.Count = 2))
+        gfrmMain.grdDevice_DP.SelectAll()
+        Raise(gfrmMain.grdDevice_DP, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 0))
+        f = Dialog(Of editDeviceDP)()
+        Assert.Equal("Edit: 2 entries", f.Text)
+        f.cmbDepartment.Text = "Sales"
+        f.OK_Button.PerformClick()
+        Assert.Equal({"Sales", "Sales"}, Stored("DEVICE").Select(Function(x) CStr(x("Department"))))
     End Sub
 
     ' Speed dials open the speed-dial dialog; an agent's DDI is saved.
