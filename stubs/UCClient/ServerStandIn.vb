@@ -8,6 +8,17 @@ Friend Module ServerStandIn
     Private ReadOnly mSessions As New List(Of Session)
     Private ReadOnly mLists As New List(Of Watch)
     Private ReadOnly mMonitors As New List(Of Watch)
+    ' Live-list and monitor events go out in order from one background thread, after the changing call has returned.
+    Private ReadOnly mEvents As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly mPoster As Threading.Tasks.Task = Threading.Tasks.Task.Factory.StartNew(Sub()
+                                                                                               For Each a In mEvents.GetConsumingEnumerable
+                                                                                                   Try
+                                                                                                       a()
+                                                                                                   Catch ex As Exception
+                                                                                                       Common.DealError(ex.Message & "  @  ServerStandIn event")
+                                                                                                   End Try
+                                                                                               Next
+                                                                                           End Sub, Threading.Tasks.TaskCreationOptions.LongRunning)
 
     ' A live list (List set) or a monitor (MonitorId set) of one session.
     Private Class Watch
@@ -22,24 +33,21 @@ Friend Module ServerStandIn
         Return If(String.IsNullOrEmpty(s), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UCServer.xml"), s)
     End Function
 
-    ' Reads the data file when it is another one or changed since it was read or written.
-    Private Sub Load()
-        Dim sPath As String = DataPath()
-        Dim dStamp As Date = If(File.Exists(sPath), File.GetLastWriteTimeUtc(sPath), Date.MinValue)
-        If mDoc IsNot Nothing AndAlso sPath = mPath AndAlso dStamp = mStamp Then Exit Sub
-        mDoc = New XmlDocument
-        If File.Exists(sPath) Then mDoc.Load(sPath) Else mDoc.LoadXml("<UCServer/>")
-        mPath = sPath
-        mStamp = dStamp
-        mLists.Clear()
-        mMonitors.Clear()
-        For Each x In Rows("SESSION")
-            x.ParentNode.RemoveChild(x)
-        Next
-        For Each s In mSessions
-            s.RowId = ""
-        Next
-        mSessions.Clear()
+    ' Reads the data file when it is another one or changed since it was read or written (by another client);
+    ' a session of this process whose row is gone is told DISCONNECTED. Each call of a connected session comes here first.
+    Friend Sub Load()
+        SyncLock mLock
+            Dim sPath As String = DataPath()
+            Dim dStamp As Date = If(File.Exists(sPath), File.GetLastWriteTimeUtc(sPath), Date.MinValue)
+            If mDoc IsNot Nothing AndAlso sPath = mPath AndAlso dStamp = mStamp Then Exit Sub
+            mDoc = New XmlDocument
+            If File.Exists(sPath) Then mDoc.Load(sPath) Else mDoc.LoadXml("<UCServer/>")
+            mPath = sPath
+            mStamp = dStamp
+            For Each s In mSessions.Where(Function(x) Find("SESSION", New dbFilter("Id", x.RowId)).Count = 0).ToList
+                Dropped(s)
+            Next
+        End SyncLock
     End Sub
 
     Private Sub Save()
@@ -88,20 +96,21 @@ Friend Module ServerStandIn
         Return New dbResult("FAILURE", sCode, sText)
     End Function
 
-    ' Tells the live lists and monitors that a row was added, changed (sChanges: the field names) or removed.
+    ' Tells the live lists and monitors that a row was added, changed (sChanges: the field names) or removed (queued, see mEvents).
     Private Sub Changed(sType As String, x As XmlElement, sChanges As String, bGone As Boolean)
-        Dim p As New dbPacket(x)
+        Dim p As New dbPacket(x), sId As String = p.Id
         For Each w In mLists.ToList
             If w.List.IsDisposed Then mLists.Remove(w)
             If w.List.IsDisposed OrElse Not String.Equals(w.Type, sType, StringComparison.OrdinalIgnoreCase) Then Continue For
             Dim bMatch As Boolean = Not bGone AndAlso (w.Filter Is Nothing OrElse w.Filter.Matches(p))
-            If bMatch AndAlso w.Ids.Contains(p.Id) Then
-                w.List.Update(Shape(x, w.Fields), sChanges)
+            Dim xRow As dbPacket = Shape(x, w.Fields)
+            If bMatch AndAlso w.Ids.Contains(sId) Then
+                mEvents.Add(Sub() w.List.Update(xRow, sChanges))
             ElseIf bMatch Then
-                w.Ids.Add(p.Id)
-                w.List.Add(Shape(x, w.Fields))
-            ElseIf w.Ids.Remove(p.Id) Then
-                w.List.Remove(p.Id)
+                w.Ids.Add(sId)
+                mEvents.Add(Sub() w.List.Add(xRow))
+            ElseIf w.Ids.Remove(sId) Then
+                mEvents.Add(Sub() w.List.Remove(sId))
             End If
         Next
         If bGone Then Exit Sub
@@ -111,13 +120,21 @@ Friend Module ServerStandIn
             Dim xEvent As New dbPacket(sType)
             xEvent.Id = p.Id
             xEvent.SubPacket("Values", True) = Shape(x, w.Fields)
-            w.Session.RaiseMonitor(w.MonitorId, "UPDATED", xEvent)
+            mEvents.Add(Sub() w.Session.RaiseMonitor(w.MonitorId, "UPDATED", xEvent))
         Next
     End Sub
 
     ' Writes each top-level value of xValues into the row (a sub-tree replaces the field's sub-tree); gives the changed names.
+    ' A user profile keeps the values it is sent under Settings, beside its own Id, UserId and Name.
     Private Function Apply(x As XmlElement, xValues As dbPacket, bKeepId As Boolean) As String
         Dim l As New List(Of String)
+        If UCase(x.LocalName) = "USERPROFILE" Then
+            xValues = xValues.Clone
+            For Each v In xValues.SubPackets.Where(Function(c) Array.IndexOf({"ID", "USERID", "NAME", "SETTINGS"}, UCase(c.Name)) < 0)
+                v.RemoveFromParent()
+                xValues.SubPacket("Settings", True).Append(v)
+            Next
+        End If
         For Each v In dbPacket.Elements(xValues.XmlElement)
             Dim sName As String = XmlConvert.DecodeName(v.LocalName)
             If bKeepId AndAlso String.Equals(sName, "Id", StringComparison.OrdinalIgnoreCase) Then Continue For
@@ -142,7 +159,9 @@ Friend Module ServerStandIn
         Return x
     End Function
 
+    ' The stand-in is this machine's server: any other server name fails as a connect to an unknown host does.
     Friend Function Connect(s As Session, sServer As String, sProduct As String) As dbResult
+        If Not {"", ".", "local", "localhost", "127.0.0.1", Environment.MachineName}.Contains(sServer, StringComparer.OrdinalIgnoreCase) Then Return Failure("NOTAVAILABLE", New Net.Sockets.SocketException(11001).Message)
         SyncLock mLock
             Load()
             If mSessions.Contains(s) Then Disconnect(s)
@@ -162,9 +181,17 @@ Friend Module ServerStandIn
         End SyncLock
     End Function
 
+    ' A session the server ended is told DISCONNECTED.
+    Private Sub Dropped(s As Session)
+        Dim sId As String = s.RowId
+        Disconnect(s)
+        s.RaiseDisconnected(New dbPacket("SESSION", "Id=" & sId))
+    End Sub
+
     ' Ends the session: its row, live lists and monitors go.
     Friend Sub Disconnect(s As Session)
         SyncLock mLock
+            Load()
             If Not mSessions.Remove(s) Then Exit Sub
             mLists.RemoveAll(Function(w) w.Session Is s)
             mMonitors.RemoveAll(Function(w) w.Session Is s)
@@ -181,13 +208,11 @@ Friend Module ServerStandIn
         SyncLock mLock
             Dim l As List(Of dbPacket) = Find(sType, xFilter).Select(Function(x) Shape(x, xFields)).ToList
             If xOptions IsNot Nothing AndAlso xOptions.Has("MergeValues") AndAlso l.Count > 1 Then
-                ' The first row becomes the merge of all: a field whose value differs between the rows is left empty.
-                Dim xMerged As dbPacket = l(0).Clone
-                For Each v In dbPacket.Elements(xMerged.XmlElement)
-                    Dim sName As String = XmlConvert.DecodeName(v.LocalName)
-                    If l.Any(Function(p) p.XmlElement(sName) Is Nothing OrElse p.XmlElement(sName).InnerXml <> v.InnerXml) Then v.InnerXml = ""
+                ' The first row becomes the merge of all: where the rows differ it keeps its own value (the edit dialogs need
+                ' a short name; a save writes only the changed fields to every row), and it gains fields only others have.
+                For Each p In l.Skip(1)
+                    l(0).Merge(p, False)
                 Next
-                l(0) = xMerged
             End If
             Dim r As dbResult = Result(l)
             If xSorts IsNot Nothing Then
@@ -288,8 +313,7 @@ Friend Module ServerStandIn
                 Case "SESSION.RESET"
                     Dim xTarget As Session = mSessions.FirstOrDefault(Function(x) String.Equals(x.RowId, sId, StringComparison.OrdinalIgnoreCase))
                     If xTarget Is Nothing Then Return Delete("SESSION", New dbFilter("Id", sId))
-                    Disconnect(xTarget)
-                    xTarget.RaiseDisconnected(New dbPacket("SESSION", "Id=" & sId))
+                    Dropped(xTarget)
                     Return New dbResult("SUCCESS")
                 Case "EQUIPMENT.DIRECTORY"
                     Return Write(sType, New dbFilter("Id", sId), New dbPacket("Values", "Text=Directory download requested at " & Now.ToString("HH:mm:ss")), Nothing)

@@ -178,25 +178,29 @@ Public Class LicensingUserTests
         Assert.False(gfrmMain.tapButtons.Enabled)
     End Sub
 
-    ' Saving an extension marked "Don't monitor" in the service-check layout posts the release; a loopback proxy refuses it.
+    ' Saving an extension marked "Don't monitor" in the service-check layout posts the release, and so does removing
+    ' extensions (one for each); a loopback proxy refuses each.
     <Fact>
     Public Sub J24_ServiceRelease()
         Dim l As New Sockets.TcpListener(IPAddress.Loopback, 0)
         l.Start()
-        Dim sRequest As String = Nothing
-        Dim t = Threading.Tasks.Task.Run(Sub()
-                                             Using c = l.AcceptTcpClient(), s = c.GetStream(), r As New IO.StreamReader(s)
-                                                 sRequest = r.ReadLine()
-                                                 Dim b = Text.Encoding.ASCII.GetBytes("HTTP/1.1 403 Forbidden" & vbCrLf & "Content-Length: 0" & vbCrLf & vbCrLf)
-                                                 s.Write(b, 0, b.Length)
-                                             End Using
-                                         End Sub)
+        Dim lRequests As New Concurrent.ConcurrentQueue(Of String)
+        Threading.Tasks.Task.Run(Sub()
+                                     Do
+                                         Using c = l.AcceptTcpClient(), s = c.GetStream(), r As New IO.StreamReader(s)
+                                             lRequests.Enqueue(r.ReadLine())
+                                             Dim b = Text.Encoding.ASCII.GetBytes("HTTP/1.1 403 Forbidden" & vbCrLf & "Content-Length: 0" & vbCrLf & vbCrLf)
+                                             s.Write(b, 0, b.Length)
+                                         End Using
+                                     Loop
+                                 End Sub)
         Dim oProxy As IWebProxy = WebRequest.DefaultWebProxy
         Try
             WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(l.LocalEndpoint, IPEndPoint).Port)
             Start("CONFIGSECTIONS=TAPI", "NoWizard=1", "Licensing=SERVICECHECK")
             Const EP As String = "c4a7e1d0-3b6f-4e28-8f51-9d2a6b7c0e13"
             gSession.dbCreate("DEVICE", New dbValues("ClassType=DE,ShortName=201,Name=Ext 201,UserId=user201,EquipmentId=" & EP))
+            gSession.dbCreate("DEVICE", New dbValues("ClassType=DE,ShortName=202,Name=Ext 202,UserId=user202,EquipmentId=" & EP))
             gfrmMain.tapiSerial.Text = "AAAAAAAQ"
             gfrmMain.ItemClick("DevicesDE:" & EP)
             SelectRow(gfrmMain.grdDevice_DE, "201")
@@ -205,10 +209,13 @@ Public Class LicensingUserTests
             Assert.Equal("user201", d.txtUserId.Text)
             d.chkDontMonitor.CheckState = CheckState.Checked
             d.OK_Button.PerformClick()
-            Assert.True(t.Wait(20000))
-            Assert.Equal("CONNECT www.service-host.example:443 HTTP/1.1", sRequest)
+            Assert.Equal({"CONNECT www.service-host.example:443 HTTP/1.1"}, lRequests)
             Assert.True(d.IsDisposed)
             Assert.Empty(Dialogs)
+            gfrmMain.grdDevice_DE.SelectAll()
+            gfrmMain.tsDevice_DE.tsRemove.PerformClick()
+            Assert.Empty(Stored("DEVICE"))
+            Assert.Equal(3, lRequests.Count)
         Finally
             WebRequest.DefaultWebProxy = oProxy
             l.Stop()
@@ -272,6 +279,17 @@ Public Class LicensingUserTests
         Dim x As dbPacket = Stored("USER").Single()
         Assert.Equal({"Jane Smith", "0711"}, {x("Name"), x("Mobile")})
         Assert.True(Pump(Function() gfrmMain.grdUser.Rows(0).Cells.Cast(Of DataGridViewCell).Any(Function(c) Trim(CStr(c.Value)) = "Jane Smith")))
+        ' Two users edited together: the changed department is saved to both.
+        gSession.dbCreate("USER", New dbValues("ClassType=UU,ShortName=jbloggs,Name=Joe Bloggs"))
+        Assert.True(Pump(Function() gfrmMain.grdUser.Rows.Count = 2))
+        gfrmMain.grdUser.SelectAll()
+        gfrmMain.tsUser.tsEdit.PerformClick()
+        d = Dialog(Of editUser)()
+        Assert.Equal("Edit: 2 entries", d.Text)
+        d.cmbDepartment.Text = "Sales"
+        d.OK_Button.PerformClick()
+        Assert.True(d.IsDisposed)
+        Assert.Equal({"Sales", "Sales"}, Stored("USER").Select(Function(u) CStr(u("Department"))))
     End Sub
 
     ' The file picker is answered with a picture the test writes; the photo is saved at once and the dialog stays open.
@@ -331,7 +349,12 @@ Public Class LicensingUserTests
                    End Function
         gfrmMain.tsUser.tsTask1.PerformClick()
         Dim x As dbPacket = Stored("USERPROFILE").Single(Function(p) p("UserId") = sUser)
-        Assert.Equal({"5", "User profile: " & CStr(gfrmMain.grdUser.Rows(0).Cells(2).Value)}, {x("Volume"), x("Name")})
+        Assert.Equal({"5", "User profile: " & CStr(gfrmMain.grdUser.Rows(0).Cells(2).Value)}, {x("Settings\Volume"), x("Name")})
+        ' The user's profile editor shows the sent settings.
+        gfrmMain.ItemClick("UserProfiles")
+        SelectRow(gfrmMain.grdUserProfile, "User profile: Jane Doe")
+        gfrmMain.tsUserProfile.tsEdit.PerformClick()
+        Assert.Equal({"Volume=5"}, Dialog(Of editUserProfile)().tvwSettings.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
     End Sub
 
     ' No Tenant licence: Add on the Tenant page is refused and no dialog opens.

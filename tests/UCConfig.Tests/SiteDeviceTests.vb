@@ -96,10 +96,10 @@ Public Class SiteDeviceTests
         Assert.Equal("Start", gfrmMain.pbxStopStart.Text.Replace("&", ""))
         gfrmMain.pbxStopStart.PerformClick()
         Assert.Equal("ONLINE", Row("EQUIPMENT", EP)("State"))
-        Assert.Equal("Stop", gfrmMain.pbxStopStart.Text.Replace("&", ""))
+        Assert.True(Pump(Function() gfrmMain.pbxStopStart.Text.Replace("&", "") = "Stop"))
         gfrmMain.pbxStopStart.PerformClick()
         Assert.Equal("OFFLINE", Row("EQUIPMENT", EP)("State"))
-        Assert.Equal("OFFLINE", gfrmMain.pbxStatus.Text)
+        Assert.True(Pump(Function() gfrmMain.pbxStatus.Text = "OFFLINE"))
     End Sub
 
     <Fact>
@@ -120,9 +120,10 @@ Public Class SiteDeviceTests
         Start("NoWizard=1")
         gfrmMain.ItemClick("PBX:" & EP)
         gfrmMain.pbxStopStart.PerformClick()
+        Assert.True(Pump(Function() gfrmMain.pbxBtnForceDir.Enabled))
         gfrmMain.pbxBtnForceDir.PerformClick()
         Assert.StartsWith("Directory download requested", Row("EQUIPMENT", EP)("Text"))
-        Assert.Contains("Directory download requested", CStr(gfrmMain.pbxLog.Items(gfrmMain.pbxLog.Items.Count - 1)))
+        Assert.True(Pump(Function() CStr(gfrmMain.pbxLog.Items(gfrmMain.pbxLog.Items.Count - 1)).Contains("Directory download requested")))
     End Sub
 
     ' Domain and the AA box alone enable Save; Cancel reloads the stored values.
@@ -170,7 +171,7 @@ Public Class SiteDeviceTests
         Assert.Equal("Start", gfrmMain.recStopStart.Text.Replace("&", ""))
         gfrmMain.recStopStart.PerformClick()
         Assert.Equal("ONLINE", Row("EQUIPMENT", sId)("State"))
-        Assert.Equal("Stop", gfrmMain.recStopStart.Text.Replace("&", ""))
+        Assert.True(Pump(Function() gfrmMain.recStopStart.Text.Replace("&", "") = "Stop"))
         gfrmMain.recStopStart.PerformClick()
         Assert.Equal("OFFLINE", Row("EQUIPMENT", sId)("State"))
     End Sub
@@ -257,6 +258,16 @@ Public Class SiteDeviceTests
         f.OK_Button.PerformClick()
         Assert.Equal("Car park", Row("DEVICE", sId)("Name"))
         Assert.True(Pump(Function() Trim(CStr(gfrmMain.grdDevice_DP.Rows(0).Cells(2).Value)) = "Car park"))
+        ' Two parks edited together: the changed department is saved to both.
+        NewRow("DEVICE", "ClassType=DP,ShortName=71,Name=Park 71,EquipmentId=" & EP)
+        Assert.True(Pump(Function() gfrmMain.grdDevice_DP.Rows.Count = 2))
+        gfrmMain.grdDevice_DP.SelectAll()
+        Raise(gfrmMain.grdDevice_DP, "OnCellDoubleClick", New DataGridViewCellEventArgs(1, 0))
+        f = Dialog(Of editDeviceDP)()
+        Assert.Equal("Edit: 2 entries", f.Text)
+        f.cmbDepartment.Text = "Sales"
+        f.OK_Button.PerformClick()
+        Assert.Equal({"Sales", "Sales"}, Stored("DEVICE").Select(Function(x) CStr(x("Department"))))
     End Sub
 
     ' Speed dials open the speed-dial dialog; an agent's DDI is saved.
@@ -289,7 +300,8 @@ Public Class SiteDeviceTests
         gfrmMain.tsDevice_DF.tsRemove.PerformClick()
         Assert.EndsWith("Are you sure you want to delete these items?", Dialogs.Single())
         Assert.Equal(sKeep, Stored("DEVICE").Single().Id)
-        Assert.Equal("*9", Trim(CStr(gfrmMain.grdDevice_DF.Rows.Cast(Of DataGridViewRow).Single().Cells(1).Value)))
+        Assert.True(Pump(Function() gfrmMain.grdDevice_DF.Rows.Count = 1))
+        Assert.Equal("*9", Trim(CStr(gfrmMain.grdDevice_DF.Rows(0).Cells(1).Value)))
     End Sub
 
     <Fact>
