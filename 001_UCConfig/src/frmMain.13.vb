@@ -560,6 +560,17 @@ L0:
         Resume Next
     End Sub
 
+    Private Sub cal_TextChanged(sender As Object, e As EventArgs) Handles excActivate.CheckedChanged, excServer.TextChanged, excUsername.TextChanged, excPassword.TextChanged
+        On Error GoTo L0
+        bDirty = True
+        calButtons.Enabled = True
+
+        Exit Sub
+L0:
+        DealError(Err.Description & "  @  cal_TextChanged")
+        Resume Next
+    End Sub
+
     Private Sub adForceNow_Click(sender As Object, e As EventArgs) Handles adForceNow.Click
         On Error GoTo L0
         gSession.dbCommand("SYSTEMPAGE", "RefreshUsers", New dbValues("Id=USERSYNC"))

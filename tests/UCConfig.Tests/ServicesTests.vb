@@ -93,10 +93,14 @@ Public Class ServicesTests
     Public Sub J56_CalendarIntegration()
         Run("-beta")
         Open("Calendar", gfrmMain.pnlCalendar)
+        ' Cancel disables the buttons; the changes after it enable Save again.
+        gfrmMain.calCancel.PerformClick()
+        Assert.False(gfrmMain.calButtons.Enabled)
         gfrmMain.excActivate.Checked = True
         gfrmMain.excServer.Text = "https://mail.example.test/ews"
         gfrmMain.excUsername.Text = "svc"
         gfrmMain.excPassword.Text = "pw"
+        Assert.True(gfrmMain.calButtons.Enabled)
         gfrmMain.calSave.PerformClick()
         Dim x As dbPacket = Page("CALENDAR")
         Assert.Equal("1|https://mail.example.test/ews|svc|pw", String.Join("|", {"EnableAvailability", "EWSURL", "EWSUsername", "EWSPassword"}.Select(Function(s) CStr(x(s)))))
