@@ -228,11 +228,13 @@ ErrHandler:
         ' stop a second run starting over this one.
         tsAD.Enabled = False
         ' Walks backwards because RemoveAt shifts the rows above the removed index down by one.
+        ' The selection is taken first: removing a row moves the current row, and its selection.
+        Dim bSelected() As Boolean = grdAD.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Selected).ToArray
         For i As Integer = grdAD.Rows.Count - 1 To 0 Step -1
             If grdAD.Rows(i).Visible = False Then Continue For
             ' Only rows both visible and selected are acted on, so rows hidden by the search
             ' filter are never changed or removed.
-            If grdAD.Rows(i).Selected = False Then Continue For
+            If bSelected(i) = False Then Continue For
 
             Select Case UCase(sButton)
                 Case "REMOVE"

@@ -37,7 +37,7 @@ Public Class ADCompareTests
     Public Sub J55_CompareActiveDirectory()
         Start("NoWizard=1", "ConfigLicences=DIRECTORY")
         gSession.dbCreate("DEVICE", New dbValues("ClassType=DE,Name=John Smith,ShortName=2001,Department="))
-        gSession.dbCreate("DEVICE", New dbValues("ClassType=DA,Name=Mary Jones,ShortName=3002,Department=Support"))
+        gSession.dbCreate("DEVICE", New dbValues("ClassType=DA,Name=Mary Jones,ShortName=3002,Department="))
         ' The navigation item, as the program built it.
         Dim items As New List(Of Control)({gfrmMain.NavPanel}), i As Integer = 0
         Do While i < items.Count
@@ -51,9 +51,14 @@ Public Class ADCompareTests
         gfrmMain.ad2Password.Text = "secret"
         gfrmMain.adCompare.PerformClick()
         Assert.True(Pump(Function() gfrmMain.adCompare.Enabled, 20))
-        ' John's department (his OU) goes to his device; Mary's number and line go to the directory.
+        ' John's and Mary's departments (their OUs) go to their devices; Mary's number and line go to the directory.
         Dim sRows = String.Join(";", gfrmMain.grdAD.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value & "|" & r.Cells(2).Value & "|" & r.Cells(3).Value & "|" & r.Cells(4).Value)).OrderBy(Function(s) s))
-        Assert.Equal("John Smith|Department||Sales;Mary Jones|OCS Tel||tel:3002;Mary Jones|Tel|3999|3002", sRows)
+        Assert.Equal("John Smith|Department||Sales;Mary Jones|Department||Support;Mary Jones|OCS Tel||tel:3002;Mary Jones|Tel|3999|3002", sRows)
+        ' A click on the last row selects it alone: only that one is applied.
+        gfrmMain.grdAD.CurrentCell = gfrmMain.grdAD.Rows(3).Cells(1)
+        gfrmMain.tsAD.tsCustom1.PerformClick()
+        Assert.Equal(3, gfrmMain.grdAD.Rows.Count)
+        Assert.Equal("John Smith=|Mary Jones=Support", String.Join("|", Stored("DEVICE").Select(Function(x) x("Name") & "=" & x("Department")).OrderBy(Function(s) s)))
         gfrmMain.grdAD.SelectAll()
         gfrmMain.tsAD.tsCustom1.PerformClick()
         Assert.Equal(0, gfrmMain.grdAD.Rows.Count)
