@@ -61,6 +61,10 @@ Public Class ctlToolbar
                 Case "DEVICE_DE", "DEVICE_DT", "DEVICE_DS"
                     tsTask1.Text = "Reset"
                     tsTask1.Tag = "Reset"
+                Case "DEVICE_DF"
+                    tsAdd.Visible = False
+                    tsEdit.Visible = False
+                    tsTasks.Visible = False
                 Case "CALL"
                     tsAdd.Visible = False
                     tsEdit.Visible = False

@@ -278,13 +278,16 @@ Public Class SiteDeviceTests
         Assert.Equal("0201234300", Row("DEVICE", sId)("DDI"))
     End Sub
 
-    ' Feature devices are removed from their own page (toolbar joined).
+    ' Feature devices are removed from their own page (toolbar joined); with no dialog for them it offers no Add or Edit.
     <Fact>
     Public Sub J51_RemoveDevices()
         Start("NoWizard=1")
         NewRow("DEVICE", "ClassType=DF,ShortName=*8,Name=Pickup,EquipmentId=" & EP)
         Dim sKeep As String = NewRow("DEVICE", "ClassType=DF,ShortName=*9,Name=Forward,EquipmentId=" & EP)
         gfrmMain.ItemClick("DevicesDF:" & EP)
+        With gfrmMain.tsDevice_DF
+            Assert.Equal({False, False, True}, {.tsAdd, .tsEdit, .tsRemove}.Select(Function(b) b.Visible))
+        End With
         SelectRow(gfrmMain.grdDevice_DF, "*8")
         gfrmMain.tsDevice_DF.tsRemove.PerformClick()
         Assert.EndsWith("Are you sure you want to delete these items?", Dialogs.Single())
