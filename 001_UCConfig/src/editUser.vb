@@ -150,7 +150,7 @@ Public Class editUser
                     On Error GoTo Do_Error
                     gSession.DownloadFile(m_Entity.Value("Photo"), sFilename)
                 End If
-                picImage.Image = Image.FromFile(sFilename)
+                picImage.Image = Image.FromFile(System.IO.Path.GetFullPath(sFilename))
             End If
 
         End If
@@ -165,9 +165,9 @@ Do_Error:
 
     Private Function IsInFolder(ByVal sPath As String, ByVal sFolder As String) As Boolean
         Try
-            ' The trailing backslash keeps sibling folders out: with base "C:\ProgramData\UC\",
+            ' The trailing separator keeps sibling folders out: with base "C:\ProgramData\UC\",
             ' the path "C:\ProgramData\UC2\a.png" does not match.
-            Dim sBase As String = System.IO.Path.GetFullPath(sFolder).TrimEnd("\"c) & "\"
+            Dim sBase As String = System.IO.Path.GetFullPath(sFolder).TrimEnd(System.IO.Path.DirectorySeparatorChar) & System.IO.Path.DirectorySeparatorChar
             Return System.IO.Path.GetFullPath(sPath).StartsWith(sBase, StringComparison.OrdinalIgnoreCase)
         Catch
             Return False

@@ -300,6 +300,10 @@ Public Class LicensingUserTests
         Assert.NotEmpty(sPhoto)
         Assert.NotNull(d.picImage.Image)
         Assert.True(d.Visible)
+        ' Reopened, the user shows the stored photo again (8x8; the placeholder is 16x16).
+        d.Close()
+        gfrmMain.tsUser.tsEdit.PerformClick()
+        Assert.Equal(New Size(8, 8), Dialog(Of editUser)().picImage.Image.Size)
     End Sub
 
     <Fact>
