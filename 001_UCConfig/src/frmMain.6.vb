@@ -325,7 +325,7 @@ Start:
           setValues.Value("Restart") = "1"
           ' A change of directory mode or user, compared against the values held in the controls'
           ' Tag, deletes every DEVICE row. This happens before the equipment row itself is saved.
-          If UCase(pbxDirMode.SelectedItem.Id) <> pbxDirMode.Tag Or pbxUser.Text <> pbxUser.Tag Then
+          If UCase(pbxDirMode.SelectedItem.Id) <> UCase(pbxDirMode.Tag) Or pbxUser.Text <> pbxUser.Tag Then
             sResult = gSession.dbDelete("DEVICE", New dbFilter("All"))
             If gUseServiceRelease Then
               For Each OneRow As DataGridViewRow In grdDevice_DE.Rows

@@ -89,6 +89,21 @@ Public Class SiteDeviceTests
         Assert.Equal({"DevicesDE", "Advanced", "PBX"}, l.ToArray)
     End Sub
 
+    ' In the TAPI layout a save deletes every device only when the directory mode or user changed.
+    <Fact>
+    Public Sub J41_TapiSaveKeepsDevicesUnlessDirectoryModeChanges()
+        Start("CONFIGSECTIONS=TAPI", "NoWizard=1")
+        NewRow("DEVICE", "ClassType=DE,ShortName=201,EquipmentId=" & EP)
+        gfrmMain.ItemClick("PBX:" & EP)
+        gfrmMain.pbxType.SelectedItem = "Cisco CME"
+        gfrmMain.pbxIP.Text = "127.0.0.1"
+        gfrmMain.pbxSave.PerformClick()
+        Assert.Single(Stored("DEVICE"))
+        gfrmMain.pbxDirMode.SelectedIndex = 1
+        gfrmMain.pbxSave.PerformClick()
+        Assert.Empty(Stored("DEVICE"))
+    End Sub
+
     <Fact>
     Public Sub J42_StartStopPbxService()
         Start("NoWizard=1")
