@@ -112,6 +112,7 @@ Friend Module TestSupport
         gfrmMain = Nothing
         gfrmLoad = Nothing
         gRunAsMdi = False
+        gTapiConfig = False
         gMdiCommand = ""
         gMdiRes = New dbResult
         gTenantId = ""
