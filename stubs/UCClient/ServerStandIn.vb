@@ -103,7 +103,7 @@ Friend Module ServerStandIn
             If w.List.IsDisposed Then mLists.Remove(w)
             If w.List.IsDisposed OrElse Not String.Equals(w.Type, sType, StringComparison.OrdinalIgnoreCase) Then Continue For
             Dim bMatch As Boolean = Not bGone AndAlso (w.Filter Is Nothing OrElse w.Filter.Matches(p))
-            Dim xRow As dbPacket = Shape(x, w.Fields)
+            Dim xRow As dbPacket = If(bMatch, Shape(x, w.Fields), Nothing)
             If bMatch AndAlso w.Ids.Contains(sId) Then
                 mEvents.Add(Sub() w.List.Update(xRow, sChanges))
             ElseIf bMatch Then
