@@ -33,22 +33,71 @@ Friend Module ServerStandIn
         Return If(String.IsNullOrEmpty(s), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "UCServer.xml"), s)
     End Function
 
-    ' Reads the data file when it is another one or changed since it was read or written (by another client);
-    ' a session of this process whose row is gone is told DISCONNECTED. Each call of a connected session comes here first.
+    ' Reads the data file when it is another one or changed since it was read or written (by another client): the rows another
+    ' client added, changed or removed reach the live lists and monitors, and a session of this process whose row is gone is
+    ' told DISCONNECTED. Each call of a connected session comes here first, and the watch below each second.
     Friend Sub Load()
         SyncLock mLock
             Dim sPath As String = DataPath()
             Dim dStamp As Date = If(File.Exists(sPath), File.GetLastWriteTimeUtc(sPath), Date.MinValue)
             If mDoc IsNot Nothing AndAlso sPath = mPath AndAlso dStamp = mStamp Then Exit Sub
-            mDoc = New XmlDocument
-            If File.Exists(sPath) Then mDoc.Load(sPath) Else mDoc.LoadXml("<UCServer/>")
+            Dim xOld As XmlDocument = If(sPath = mPath, mDoc, Nothing)
+            Dim xNew As New XmlDocument
+            If File.Exists(sPath) Then xNew.Load(sPath) Else xNew.LoadXml("<UCServer/>")
+            mDoc = xNew
             mPath = sPath
             mStamp = dStamp
+            If xOld IsNot Nothing Then Compare(xOld)
             For Each s In mSessions.Where(Function(x) Find("SESSION", New dbFilter("Id", x.RowId)).Count = 0).ToList
                 Dropped(s)
             Next
         End SyncLock
     End Sub
+
+    ' Tells the live lists and monitors of the rows that differ from the data file as it was read before.
+    Private Sub Compare(xOld As XmlDocument)
+        Dim Key As Func(Of XmlElement, String) = Function(x) x.LocalName & "|" & New dbPacket(x).Id
+        Dim lOld = dbPacket.Elements(xOld.DocumentElement).ToLookup(Key), lNew = dbPacket.Elements(mDoc.DocumentElement).ToLookup(Key)
+        For Each x In dbPacket.Elements(mDoc.DocumentElement)
+            Dim xWas As XmlElement = lOld(Key(x)).FirstOrDefault
+            If xWas IsNot Nothing AndAlso xWas.InnerXml = x.InnerXml Then Continue For
+            Dim sNames = If(xWas Is Nothing, Enumerable.Empty(Of String), dbPacket.Elements(x).Concat(dbPacket.Elements(xWas)).Select(Function(c) c.LocalName).Distinct.Where(Function(n) x(n)?.InnerXml <> xWas(n)?.InnerXml).Select(AddressOf XmlConvert.DecodeName))
+            Changed(XmlConvert.DecodeName(x.LocalName), x, Join(sNames.ToArray, ","), False)
+        Next
+        For Each x In dbPacket.Elements(xOld.DocumentElement).Where(Function(o) Not lNew.Contains(Key(o)))
+            Changed(XmlConvert.DecodeName(x.LocalName), x, "", True)
+        Next
+    End Sub
+
+    ' The watch: each second the data file is read if another client changed it, and the sessions of this machine's
+    ' programs that have ended go, as a server drops a session whose connection closes.
+    Private ReadOnly mWatch As New Threading.Timer(AddressOf Watch_Tick, Nothing, 1000, 1000)
+
+    Private Sub Watch_Tick(state As Object)
+        Try
+            SyncLock mLock
+                Load()
+                For Each x In Rows("SESSION").Where(AddressOf Ended).ToList
+                    x.ParentNode.RemoveChild(x)
+                    Save()
+                    Changed("SESSION", x, "", True)
+                Next
+            End SyncLock
+        Catch ex As Exception
+            Common.DealError(ex.Message & "  @  ServerStandIn watch")
+        End Try
+    End Sub
+
+    ' A session row of a program on this machine (its Process id) that runs no more.
+    Private Function Ended(x As XmlElement) As Boolean
+        Dim p As New dbPacket(x), iProcess As Integer
+        If Not String.Equals(CStr(p.Value("Host", "")), Environment.MachineName, StringComparison.OrdinalIgnoreCase) OrElse Not Integer.TryParse(CStr(p.Value("Process", "")), iProcess) Then Return False
+        Try
+            Return Process.GetProcessById(iProcess).HasExited
+        Catch ex As ArgumentException
+            Return True
+        End Try
+    End Function
 
     Private Sub Save()
         mDoc.Save(mPath)
@@ -164,10 +213,12 @@ Friend Module ServerStandIn
         If Not {"", ".", "local", "localhost", "127.0.0.1", Environment.MachineName}.Contains(sServer, StringComparer.OrdinalIgnoreCase) Then Return Failure("NOTAVAILABLE", New Net.Sockets.SocketException(11001).Message)
         SyncLock mLock
             Load()
-            If mSessions.Contains(s) Then Disconnect(s)
+            ' A session that is connected stays as it is.
+            If mSessions.Contains(s) Then Return Result(Find("SESSION", New dbFilter("Id", s.RowId)).Select(Function(r) Shape(r, Nothing)))
             Dim xValues As New dbPacket("Values")
             xValues("Start") = Now.ToString("yyyy-MM-dd HH:mm:ss")
             xValues("Host") = Environment.MachineName
+            xValues("Process") = Process.GetCurrentProcess.Id
             xValues("User\Name") = Environment.UserName
             xValues("Application") = sProduct
             xValues("Transport") = If(Len(sServer) = 0, "Local", "TCP " & sServer)
@@ -188,11 +239,11 @@ Friend Module ServerStandIn
         s.RaiseDisconnected(New dbPacket("SESSION", "Id=" & sId))
     End Sub
 
-    ' Ends the session: its row, live lists and monitors go.
+    ' Ends the session: its row, live lists and monitors go. A session that is closing is not told that its row has gone.
     Friend Sub Disconnect(s As Session)
         SyncLock mLock
-            Load()
             If Not mSessions.Remove(s) Then Exit Sub
+            Load()
             mLists.RemoveAll(Function(w) w.Session Is s)
             mMonitors.RemoveAll(Function(w) w.Session Is s)
             For Each x In Find("SESSION", New dbFilter("Id", s.RowId))

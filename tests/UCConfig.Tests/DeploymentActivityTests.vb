@@ -201,11 +201,17 @@ Public Class DeploymentActivityTests
     <Fact>
     Public Sub J86_WatchAndResetSession()
         Start("NoWizard=1")
-        ' Another program's session, as it writes it into the same data file; Reset removes it.
-        Dim sFile As String = Environment.GetEnvironmentVariable("UCSERVER_DATA")
-        IO.File.WriteAllText(sFile, IO.File.ReadAllText(sFile).Replace("</UCServer>", "<SESSION><Id>s2</Id><Start>2026-01-05 09:00:00</Start><Host>PC2</Host><Application>Other client</Application></SESSION></UCServer>"))
         gfrmMain.ItemClick("Sessions")
-        Assert.Contains("|Other client|", Cells(gfrmMain.grdSession))
+        ' Another program starts on the same data file (it writes its session there), then closes (its row goes): the open
+        ' page follows within seconds, with no call. It starts again, and Reset removes its session.
+        Dim sFile As String = Environment.GetEnvironmentVariable("UCSERVER_DATA"), sBefore As String = IO.File.ReadAllText(sFile)
+        Dim sOther As String = sBefore.Replace("</UCServer>", "<SESSION><Id>s2</Id><Start>2026-01-05 09:00:00</Start><Host>PC2</Host><Application>Other client</Application></SESSION></UCServer>")
+        IO.File.WriteAllText(sFile, sOther)
+        Assert.True(Pump(Function() Cells(gfrmMain.grdSession).Contains("|Other client|"), 5))
+        IO.File.WriteAllText(sFile, sBefore)
+        Assert.True(Pump(Function() gfrmMain.grdSession.Rows.Count = 1, 5))
+        IO.File.WriteAllText(sFile, sOther)
+        Assert.True(Pump(Function() gfrmMain.grdSession.Rows.Count = 2, 5))
         SelectRow(gfrmMain.grdSession, "Other client")
         gfrmMain.tsSession.tsTask1.PerformClick()
         Assert.Equal(gProductName, Stored("SESSION").Single()("Application"))

@@ -53,11 +53,16 @@ Public Class StartTests
         gfrmLoad.txtServer.Text = "local"
         gfrmLoad.btnConnect.PerformClick()
         Assert.True(Pump(Function() gfrmMain.Visible))
-        Assert.Equal("TCP 127.0.0.1", Stored("SESSION").Single()("Transport"))
-        ' The retry connects too, to the server now named.
+        Dim xSession As dbPacket = Stored("SESSION").Single()
+        Assert.Equal("TCP 127.0.0.1", xSession("Transport"))
+        gfrmMain.ItemClick("Sessions")
+        ' The retry answers success too, and leaves the connected session as it is: its row, and the page's live list.
         Assert.True(Pump(Function() iAnswers = 3))
         RemoveHandler gSession.AsyncResponse, h
         Assert.Single(Dialogs)
+        Assert.Equal(xSession.Id, Stored("SESSION").Single().Id)
+        NewRow("SESSION", "Application=Other client")
+        Assert.True(Pump(Function() gfrmMain.grdSession.Rows.Count = 2))
     End Sub
 
     ' Cancel ends the process (End), so a child runner runs this test again; End leaves no summary.
@@ -81,15 +86,26 @@ Public Class StartTests
         Assert.Equal(gProductName & ": Disconnected", gfrmMain.Text)
         Assert.EndsWith("Connection to the server has been lost.", Dialogs.Single())
         Assert.Empty(Stored("SESSION"))
-        ' Connected again; another program on the same data file resets this session (its row goes): the next call is told.
-        gSession.AutoConnectService("", gProductName, "SVC", "")
+        ' Connected again; another program on the same data file resets this session (its row goes): it is told within
+        ' seconds, with no call of its own.
         Dim sFile As String = Environment.GetEnvironmentVariable("UCSERVER_DATA"), x As New Xml.XmlDocument
-        x.Load(sFile)
-        x.DocumentElement.RemoveChild(x.DocumentElement("SESSION"))
-        x.Save(sFile)
-        gfrmMain.ItemClick("Sessions")
-        Assert.True(Pump(Function() Dialogs.Count = 2))
+        Dim Reset As Action = Sub()
+                                  gSession.AutoConnectService("", gProductName, "SVC", "")
+                                  x.Load(sFile)
+                                  x.DocumentElement.RemoveChild(x.DocumentElement("SESSION"))
+                                  x.Save(sFile)
+                              End Sub
+        Reset()
+        Assert.True(Pump(Function() Dialogs.Count = 2, 5))
         Assert.EndsWith("Connection to the server has been lost.", Dialogs(1))
+        ' Reset again and closed at once (the watch has just told the last one): the closing session is not told.
+        Reset()
+        Dim iTold As Integer, h As Session.AsyncEventEventHandler = Sub(c, n, p) iTold += 1
+        AddHandler gSession.AsyncEvent, h
+        gfrmMain.Close()
+        Assert.True(gfrmMain.IsDisposed)
+        Assert.False(Pump(Function() iTold > 0, 2))
+        RemoveHandler gSession.AsyncEvent, h
     End Sub
 
     <Fact>

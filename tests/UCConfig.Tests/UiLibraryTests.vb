@@ -40,6 +40,9 @@ Public Class UiLibraryTests
             xRestart = Process.GetProcesses().FirstOrDefault(Function(x) ProcFile(x.Id, "cmdline").EndsWith(" -Language=GERMAN"))
             Assert.NotNull(xRestart)
             Assert.Contains("UCConfig.exe", ProcFile(xRestart.Id, "cmdline"))
+            ' The ended program's session goes, as a server drops one whose connection closes: one session, the restart's.
+            Dim sData As String = ProcFile(xRestart.Id, "environ").Split(" "c).First(Function(s) s.StartsWith("UCSERVER_DATA=")).Substring(14)
+            Assert.True(Pump(Function() Split(IO.File.ReadAllText(sData), "<SESSION>").Length = 2 AndAlso IO.File.ReadAllText(sData).Contains("<Process>" & xRestart.Id & "</Process>"), 30))
         Finally
             If xRestart IsNot Nothing Then
                 ' The child's data folder, which the restarted program uses too.
