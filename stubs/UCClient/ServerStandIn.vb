@@ -78,9 +78,7 @@ Friend Module ServerStandIn
             SyncLock mLock
                 Load()
                 For Each x In Rows("SESSION").Where(AddressOf Ended).ToList
-                    x.ParentNode.RemoveChild(x)
-                    Save()
-                    Changed("SESSION", x, "", True)
+                    Delete("SESSION", New dbFilter("Id", New dbPacket(x).Id))
                 Next
             End SyncLock
         Catch ex As Exception

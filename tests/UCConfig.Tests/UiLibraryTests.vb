@@ -28,7 +28,7 @@ Public Class UiLibraryTests
         End If
         sReport = IO.Path.GetTempFileName()
         Dim sOld As Object = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Language", "UC", "")
-        Dim xRestart As Process = Nothing
+        Dim xRestart As Process = Nothing, sData As String = Nothing
         Try
             Dim p As New ProcessStartInfo(Process.GetCurrentProcess.MainModule.FileName, String.Format("""{0}"" ""{1}"" -noshadow -method UCConfig.Tests.UiLibraryTests.J09_ChangeLanguage", Environment.GetCommandLineArgs()(0), IO.Path.Combine(Base, "UCConfig.Tests.dll"))) With {.UseShellExecute = False}
             p.EnvironmentVariables("UCCONFIG_J09") = sReport
@@ -39,14 +39,16 @@ Public Class UiLibraryTests
             Assert.EndsWith(sNotice & vbNewLine & vbNewLine & "Zum Wechseln der Sprache muss das Programm neu starten. Es wird jetzt beendet.", IO.File.ReadAllText(sReport))
             xRestart = Process.GetProcesses().FirstOrDefault(Function(x) ProcFile(x.Id, "cmdline").EndsWith(" -Language=GERMAN"))
             Assert.NotNull(xRestart)
+            ' The child's data folder, which the restarted program uses too.
+            sData = ProcFile(xRestart.Id, "environ").Split(" "c).First(Function(s) s.StartsWith("UCSERVER_DATA=")).Substring(14)
             Assert.Contains("UCConfig.exe", ProcFile(xRestart.Id, "cmdline"))
             ' The ended program's session goes, as a server drops one whose connection closes: one session, the restart's.
-            Dim sData As String = ProcFile(xRestart.Id, "environ").Split(" "c).First(Function(s) s.StartsWith("UCSERVER_DATA=")).Substring(14)
-            Assert.True(Pump(Function() Split(IO.File.ReadAllText(sData), "<SESSION>").Length = 2 AndAlso IO.File.ReadAllText(sData).Contains("<Process>" & xRestart.Id & "</Process>"), 30))
+            Assert.True(Pump(Function()
+                                 Dim sText As String = IO.File.ReadAllText(sData)
+                                 Return Split(sText, "<SESSION>").Length = 2 AndAlso sText.Contains("<Process>" & xRestart.Id & "</Process>")
+                             End Function, 30))
         Finally
             If xRestart IsNot Nothing Then
-                ' The child's data folder, which the restarted program uses too.
-                Dim sData As String = ProcFile(xRestart.Id, "environ").Split(" "c).First(Function(s) s.StartsWith("UCSERVER_DATA=")).Substring(14)
                 xRestart.Kill()
                 xRestart.WaitForExit(5000)
                 IO.Directory.Delete(IO.Path.GetDirectoryName(sData), True)
