@@ -82,6 +82,7 @@ skip:
         ' when there is no set or the filter differs.
         If m_Entities Is Nothing Or m_Filter <> sFilter Then
             If Not m_Entities Is Nothing Then m_Entities.Dispose()
+            m_Entities = Nothing
             ' A suffixed type becomes a base type plus a ClassType filter. For example,
             ' "DEVICE_DE" queries "DEVICE" with ClassType "DE".
             If InStr(m_EntityType, "_") > 0 Then
