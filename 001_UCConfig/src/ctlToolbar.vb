@@ -5,6 +5,7 @@ Public Class ctlToolbar
     Public Event ButtonClick(sender As Object, sButton As String)
     Public Event SearchChanged(sender As Object, sText As String)
     Private m_EntityType As String
+    Private m_ShowDisabledInit As Boolean
 
     ''' <summary>
     ''' Setting this property resets every button to a default layout and then adjusts it for the
@@ -31,18 +32,23 @@ Public Class ctlToolbar
             tsTask4.Visible = False
             tsCustom1.Visible = False
             tsCustom2.Visible = False
+            tsSearch.Visible = True
+            tsLabel.Visible = True
             Select Case m_EntityType
                 Case "USER"
                     tsTask1.Text = "Apply user settings"
                     tsTask1.Tag = "SendSettings"
                     tsShowDisabled.Visible = True
                     ' Calling the click handler flips the Show disabled toggle and raises
-                    ' SearchChanged. The starting state depends on the Tag left by any earlier
-                    ' call, so setting USER or TENANT twice flips it back.
-                    tsShowDisabled_Click(Nothing, Nothing)
+                    ' SearchChanged. It is called only the first time USER or TENANT is set, so
+                    ' later settings keep the toggle's current state.
+                    If Not m_ShowDisabledInit Then tsShowDisabled_Click(Nothing, Nothing)
+                    m_ShowDisabledInit = True
                 Case "TENANT"
+                    tsTasks.Visible = False
                     tsShowDisabled.Visible = True
-                    tsShowDisabled_Click(Nothing, Nothing)
+                    If Not m_ShowDisabledInit Then tsShowDisabled_Click(Nothing, Nothing)
+                    m_ShowDisabledInit = True
                 Case "COMPUTER_PC"
                     ' Packages are offered unless the branding text "ShowPackages", which defaults
                     ' to "1", turns them off. Otherwise the Tasks menu is hidden.
