@@ -225,6 +225,9 @@ ET:
             Exit Sub
         End If
         lblOptions.Visible = False
+        For i As Integer = pnlCRMOptions.Controls.Count - 1 To 0 Step -1
+            pnlCRMOptions.Controls(i).Dispose()
+        Next
         pnlCRMOptions.Controls.Clear()
         Dim xSelectedApp As dbPacket = cmbType.SelectedItem
         If xSelectedApp Is Nothing Then Exit Sub
