@@ -96,6 +96,7 @@ ErrHandler:
         ' Each run first resets to a disabled domain and Trusted "No"; only the chosen mode turns
         ' them back on.
         txtDomain.Enabled = False
+        txtServer.Enabled = False
 
         m_NewValues.Value("Trusted", True) = "No"
         ' With no selection, Mode is left unwritten and Trusted stays "No".

@@ -136,6 +136,9 @@ Public Class ServicesTests
         Open("Federation", gfrmMain.pnlFederation)
         gfrmMain.tsFederation.tsAdd.PerformClick()
         Dim f As editFederation = Dialog(Of editFederation)()
+        ' A server typed for Direct is not kept once the mode is Block.
+        f.cmbMode.SelectedIndex = 0
+        f.txtServer.Text = "peer.example.test"
         f.cmbMode.SelectedIndex = 1
         f.txtDomain.Text = "spam.example.test"
         Assert.Contains("Deny", f.txtNotes.Text)
