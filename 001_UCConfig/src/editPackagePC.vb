@@ -69,9 +69,11 @@ Proceed:
             MsgBox(QT("Cannot find file: <1>", False, dlg.FileName), MsgBoxStyle.Exclamation)
             Exit Sub
         End If
+        On Error GoTo Failed
         doc.LoadXml(UncompressFile(dlg.FileName))
         ' LastChild skips any XML declaration before the root element.
         dbP = New dbPacket(doc.LastChild)
+        On Error GoTo ErrorHandler
         txtShortName.Text = dbP.Value("ShortName")
         txtName.Text = dbP.Value("Name")
         m_NewValues.Value("ClassType") = "PC"
@@ -89,6 +91,7 @@ Proceed:
         OK_Button_Click(Nothing, Nothing)
 
 
+        On Error GoTo Failed
         dbRes = gSession.UploadFile(dlg.FileName)
 
         If dbRes.Success Then
@@ -96,6 +99,10 @@ Proceed:
         Else
             MsgBox(QT("Upload unsuccessful") & ": " & dbRes.ErrorText, MsgBoxStyle.Exclamation)
         End If
+        Exit Sub
+
+Failed:
+        DealError(Err.Description & "  @  editPackage.btnUpload_Click")
 
     End Sub
 

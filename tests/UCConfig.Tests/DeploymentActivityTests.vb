@@ -78,6 +78,13 @@ Public Class DeploymentActivityTests
         gfrmMain.tsPackage_PC.tsTask1.PerformClick()
         Assert.EndsWith("The file is too large to upload", Dialogs.Single())
         Assert.Empty(Stored("PACKAGE"))
+        ' A file that is not a package leaves no row and is not uploaded.
+        Dim sFile As String = PackageFile()
+        IO.File.WriteAllText(sFile, "not a package")
+        Reply(sFile)
+        gfrmMain.tsPackage_PC.tsTask1.PerformClick()
+        Assert.Empty(Stored("PACKAGE"))
+        Assert.False(IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(sFile), "UCServer_files", "softphone.pkg")))
     End Sub
 
     <Fact>
