@@ -174,6 +174,12 @@ Do_Error:
         End Try
     End Function
 
+    Private Function LoadImageCopy(ByVal sPath As String) As Image
+        Using img As Image = Image.FromFile(sPath)
+            Return New Bitmap(img)
+        End Using
+    End Function
+
     Private Sub cmb_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTenantId.SelectedIndexChanged
         Dim sKey As String
 
@@ -219,9 +225,8 @@ Do_Error:
         sKey = Mid(sender.name, 4)
         m_NewValues.Value(sKey, True) = CType(sender, ComboBox).SelectedItem.id
 
-        ' Item order matters here. The number fields are locked when index 1 is selected, so
-        ' adding, removing or reordering entries in this list changes which choice locks them.
-        txtDeskDevice.Enabled = cmbADSync.SelectedIndex <> 1
+        ' The number fields are locked when the "FromAD" entry is selected.
+        txtDeskDevice.Enabled = cmbADSync.SelectedItem Is Nothing OrElse CType(cmbADSync.SelectedItem, UCClient.dbPacket).Value("Id") <> "FromAD"
         txtSecondDevice.Enabled = txtDeskDevice.Enabled
         txtMobileDevice.Enabled = txtDeskDevice.Enabled
         txtDDI.Enabled = txtDeskDevice.Enabled
@@ -292,7 +297,9 @@ Do_Error:
 
         ' The stored Photo is the file name the server returns, not the local path.
         m_NewValues.Value("Photo") = objReply.Value("Filename")
-        picImage.Image = Image.FromFile(dlg.FileName)
+        Dim oldImage As Image = picImage.Image
+        picImage.Image = LoadImageCopy(dlg.FileName)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         ' The OK handler runs straight after a successful upload, so the new photo is applied
         ' without a separate OK click.
