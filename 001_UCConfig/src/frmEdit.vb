@@ -88,7 +88,7 @@ EXIT_SUB:
                     If InStr(sPart, "L", CompareMethod.Text) > 0 Then sShortNameDef = "L"
                     If InStr(sPart, "##", CompareMethod.Text) > 0 Then sShortNameDef = "##"
 
-                    sPart = Replace(Replace(Replace(sPart, "L", ""), "A", ""), "##", "")
+                    sPart = Replace(Replace(Replace(sPart, "L", "", , , CompareMethod.Text), "A", "", , , CompareMethod.Text), "##", "")
 
                     ' Example: "L100-105" becomes "100-105", giving lFrom 100 and lTo 105. A lone
                     ' "100" leaves nothing after the dash, so Val returns 0 for lTo.
@@ -102,7 +102,7 @@ EXIT_SUB:
                         OK_Button.Enabled = True
                         Cancel_Button.Enabled = True
                         Exit Sub
-                    ElseIf (lTo - lFrom) > 500 Then
+                    ElseIf (lTo - lFrom) >= 500 Then
                         MsgBox(QT("The range <1>-<2> is to large. Please limit the range to a maximum of 500 devices.", False, lFrom, lTo), MsgBoxStyle.Exclamation)
                         Tabs.Enabled = True
                         OK_Button.Enabled = True
@@ -137,6 +137,9 @@ EXIT_SUB:
                                     End Select
                                 End If
                                 NewEntity = gSession.dbCreate(m_Type, m_NewValues)
+                                If Not NewEntity.Success Then
+                                    MsgBox(QT("The device <1> could not be created.", False, sShortNameDef & J), MsgBoxStyle.Exclamation)
+                                End If
                                 ' Showing the current number and calling DoEvents repaints the
                                 ' dialog during a long range. The buttons were disabled above, so
                                 ' a click meanwhile cannot start a second save.
@@ -168,6 +171,11 @@ EXIT_SUB:
         Tabs.Enabled = True
         OK_Button.Enabled = True
         Cancel_Button.Enabled = True
+
+        If Not NewEntity.Success Then
+            MsgBox(QT("The changes could not be saved. Please correct and try again."), MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
 
         ' When called from code with no sender, the values are saved but the dialog stays open.
         If sender Is Nothing Then Exit Sub

@@ -225,6 +225,12 @@ Public Class SiteDeviceTests
         Assert.Equal({"100 Ext 100", "101 Reception", "102 Ext 102"}, Stored("DEVICE").Select(Function(p) p("ShortName") & " " & p("Name")).OrderBy(Function(s) s).ToArray)
         Assert.True(Stored("DEVICE").All(Function(p) p("ClassType") = "DE" And p("EquipmentId") = EP))
         Assert.Equal(3, gfrmMain.grdDevice_DE.Rows.Count)
+        ' A prefix letter typed in lower case is taken off the numbers too.
+        gfrmMain.tsDevice_DE.tsAdd.PerformClick()
+        f = Dialog(Of editDeviceDE)()
+        f.txtShortName.Text = "l200-201"
+        f.OK_Button.PerformClick()
+        Assert.Equal({"L200", "L201"}, Stored("DEVICE").Select(Function(p) CStr(p("ShortName"))).Where(Function(s) s.StartsWith("L")).OrderBy(Function(s) s).ToArray)
     End Sub
 
     <Fact>
@@ -283,6 +289,15 @@ Public Class SiteDeviceTests
         f.cmbDepartment.Text = "Sales"
         f.OK_Button.PerformClick()
         Assert.Equal({"Sales", "Sales"}, Stored("DEVICE").Select(Function(x) CStr(x("Department"))))
+        ' The entry is deleted while its dialog is open: OK says the save failed and keeps the dialog.
+        SelectRow(gfrmMain.grdDevice_DP, "70")
+        gfrmMain.tsDevice_DP.tsEdit.PerformClick()
+        f = Dialog(Of editDeviceDP)()
+        gSession.dbDelete("DEVICE", New dbFilter("Id", sId))
+        f.txtName.Text = "Gone"
+        f.OK_Button.PerformClick()
+        Assert.EndsWith("The changes could not be saved. Please correct and try again.", Dialogs.Single())
+        Assert.True(f.Visible)
     End Sub
 
     ' Speed dials open the speed-dial dialog; an agent's DDI is saved.
