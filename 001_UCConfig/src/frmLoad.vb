@@ -11,6 +11,8 @@ Public Class frmLoad
              As Short, ByVal wParam As UShort, ByVal lParam As _
              Integer) As Integer
 
+   Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Boolean
+
 
    Friend Sub frmLoad_Load(
                           ByVal sender As System.Object,
@@ -51,10 +53,13 @@ Public Class frmLoad
       Dim bmpLogo As Bitmap
       bmpLogo = GetBrandingImage("UCCONFIG32")
       If Not (bmpLogo Is Nothing) Then
-         Me.Icon = Icon.FromHandle(bmpLogo.GetHicon)
+         Dim hLogoIcon As IntPtr = bmpLogo.GetHicon
+         Me.Icon = CType(Icon.FromHandle(hLogoIcon).Clone(), Icon)
          If Not (gfrmMain Is Nothing) Then
-            gfrmMain.Icon = Icon.FromHandle(bmpLogo.GetHicon)
+            gfrmMain.Icon = CType(Icon.FromHandle(hLogoIcon).Clone(), Icon)
          End If
+         ' DestroyIcon is in user32, which only Windows has.
+         If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hLogoIcon)
 
       End If
 
@@ -243,7 +248,11 @@ ErrorHandler:
    Public Sub ConnectRetry(state As Object)
       On Error GoTo ErrorHandler
       Threading.Thread.Sleep(4000)
-      gSession.AutoConnect(gServer, gProductName, "", "", "ADMINISTRATOR", "CONNECT")
+      If Len(gServer) = 0 Then
+         gSession.AutoConnectService(gServer, gProductName, "SVC", "", "CONNECT")
+      Else
+         gSession.AutoConnect(gServer, gProductName, "", "", "ADMINISTRATOR", "CONNECT")
+      End If
       Exit Sub
 ErrorHandler:
       DealError(Err.Description & "  @  frmLoad.ConnectRetry")
