@@ -103,9 +103,9 @@ L1:
 
         mainLanguage.Visible = mainLanguage.Items.Count > 1
 
-        ' Two or fewer dictionaries found: ENGLISHUS is appended for sites, and the main picker is
+        ' No dictionaries found: ENGLISHUS is appended for sites, and the main picker is
         ' hidden.
-        If siteLanguage.Items.Count <= 2 Then
+        If siteLanguage.Items.Count = 0 Then
             uProduct = New dbPacket("Language", "Id=ENGLISHUS,Name=" & UCDatabase.GetText("Language", "ENGLISHUS"))
             uProduct.ToStringName = "Name"
             siteLanguage.Items.Add(uProduct)
