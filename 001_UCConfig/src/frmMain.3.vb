@@ -52,8 +52,8 @@ Partial Public Class frmMain
             With xSec
                 .Dock = System.Windows.Forms.DockStyle.Top
                 .SubSection = True
-                .StartExpanded = GetBrandingInteger("CONFIGSECTIONSOPEN", 0)
                 .StartExpanded = True
+                .StartExpanded = GetBrandingInteger("CONFIGSECTIONSOPEN", 0)
                 .BackColor = NavPanel.BackColor
                 .ForeColor = GetBrandingColor("ConfigSectionTextColor", .ForeColor)
             End With
@@ -116,7 +116,7 @@ Partial Public Class frmMain
 
             End If
             xSec.RedrawSize()
-            gEquipPanel.Add(xSec)
+            If gEquipPanel IsNot Nothing Then gEquipPanel.Add(xSec) Else xPnl.Controls.Add(xSec)
         End If
 
         ' With Top docking, the control brought to the front is docked last. This keeps the
