@@ -151,13 +151,13 @@ Begin:
                     Dim sAddress As String = hResponse.FirstEntity("Address")
                     ' The address is split on CRLF, and vbCrLf is appended so a string without a
                     ' break still ends the search. For "1 High St" + CRLF + "Town" + CRLF + "PC1":
-                    ' this line gets "1 High St", the town fallback is "Town" + CRLF + "PC1" (the
-                    ' whole remainder), and the postcode fallback is "PC1". A single-line address
+                    ' this line gets "1 High St", the town fallback is "Town" (the next line only),
+                    ' and the postcode fallback is "PC1". A single-line address
                     ' leaves both fallbacks empty.
                     licAddress.Text = Strings.Left(sAddress, InStr(sAddress & vbCrLf, vbCrLf) - 1)
                     licAddress2.Text = hResponse.FirstEntity("Address2", "")
                     sAddress = Mid(sAddress, InStr(sAddress & vbCrLf, vbCrLf) + 2)
-                    licTown.Text = hResponse.FirstEntity("Town", sAddress)
+                    licTown.Text = hResponse.FirstEntity("Town", Strings.Left(sAddress, InStr(sAddress & vbCrLf, vbCrLf) - 1))
                     licProvince.Text = hResponse.FirstEntity("Province")
                     sAddress = Mid(sAddress, InStr(sAddress & vbCrLf, vbCrLf) + 2)
                     licPostalcode.Text = hResponse.FirstEntity("PostalCode", sAddress)
@@ -368,8 +368,8 @@ Begin:
                 ' therefore never empty, and index 0 below always exists.
                 Dim sDirModes = GetBrandingText("DirectoryModes", "Group,Enterprise")
                 Dim bSingle As Boolean
-                ' bSingle is reset for every non-single mode. The directory panels are hidden only
-                ' when "Single" is the last entry in the branding list.
+                ' bSingle is set once any mode is single. The directory panels are hidden whenever
+                ' "Single" appears in the branding list.
                 For Each sMode In sDirModes.Split(",")
                     elThis = New dbPacket("Item", "Id=" & sMode)
                     If UCase(sMode) = "SINGLE" Then
@@ -379,7 +379,6 @@ Begin:
 
                     Else
                         elThis.Value("Name") = QT(Proper(sMode))
-                        bSingle = False
                     End If
                     elThis.ToStringName = "Name"
                     pbxDirMode.Items.Add(elThis)
