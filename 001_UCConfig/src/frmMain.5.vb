@@ -188,9 +188,9 @@ Err_:
                 ' DefaultButton2 makes Cancel the default, so pressing Enter does not delete.
                 If MsgBox(QT("Are you sure you want to delete these items?"), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton2, gAppDisplayName) = MsgBoxResult.Ok Then
                     result = gSession.dbDelete(sType, oFilter)
-                    ' Releasing the service per device runs after the delete request whatever its
-                    ' result. It uses each selected row's colUserId cell.
-                    If gUseServiceRelease Then
+                    ' Releasing the service per device runs only after a successful delete request.
+                    ' It uses each selected row's colUserId cell.
+                    If gUseServiceRelease AndAlso result IsNot Nothing AndAlso result.Success Then
                         If sType = "DEVICE" Then
                             For Each oRow As DataGridViewRow In grd.SelectedRows
                                 ServiceRelease(oRow.Cells("colUserId").Value)
