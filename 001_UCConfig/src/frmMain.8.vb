@@ -62,6 +62,7 @@ L1:
         lblIP.Text = QT("&IP address:", True, "", "")
         lblIP2.Text = QT("I&P address:", True, "", "")
         lblPbxUser.Text = QT("&Username:", True, "", "")
+        lblTrunkLength.Text = QT("Trunk &length:", True, "", "")
 
         ' Relay Connection relabels these as extension bounds, so they are restored to trunk
         ' bounds here.
