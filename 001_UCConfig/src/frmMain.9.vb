@@ -72,6 +72,8 @@ Partial Public Class frmMain
             ' Lets the UI repaint every 1000 rows during long loads.
             If intIndex Mod 1000 = 0 Then System.Windows.Forms.Application.DoEvents()
         End While
+        dt.Close()
+        cmd.Dispose()
         ' Trims the array to the rows actually read. With no rows this is ReDim (-1), which gives
         ' an empty array.
         ReDim Preserve Locs(intIndex - 1)
@@ -232,6 +234,9 @@ oops:
         pnlTrunks.Visible = False
         pnlGroups.Visible = False
         pnlAgents.Visible = False
+        pnlCallHistory.Visible = False
+        pnlAvailability.Visible = False
+        pnlParks.Visible = False
 
         Select Case UCase(sPage)
             Case "WIZARD"
