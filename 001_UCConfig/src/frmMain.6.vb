@@ -327,7 +327,7 @@ Start:
           ' Tag, deletes every DEVICE row. This happens before the equipment row itself is saved.
           If UCase(pbxDirMode.SelectedItem.Id) <> UCase(pbxDirMode.Tag) Or pbxUser.Text <> pbxUser.Tag Then
             sResult = gSession.dbDelete("DEVICE", New dbFilter("All"))
-            If gUseServiceRelease Then
+            If gUseServiceRelease AndAlso sResult IsNot Nothing AndAlso sResult.Success Then
               For Each OneRow As DataGridViewRow In grdDevice_DE.Rows
                 ' The release runs once per row in the device grid, taken before the grid is
                 ' redrawn.
