@@ -344,6 +344,7 @@ L0:
 
                     licCountry.Items.Add(xPacket)
                 Loop
+                xReader.Close()
             End If
         End If
 
