@@ -25,7 +25,7 @@ Public Class DataClassTests
         Assert.Equal("0", AD.CheckMatches(xUsers(1), xUc.Entities.Packet).Value("Match1\Percent", "0"))
     End Sub
 
-    ' frmMain.10.vb: GetLicense sums the allocations of its code, shows YYMMDD expiry and versions, refuses a wrong validation.
+    ' frmMain.GetLicense.vb: GetLicense sums the allocations of its code, shows YYMMDD expiry and versions, refuses a wrong validation.
     <Fact>
     Public Sub GetLicense_RowsFromLicencePage()
         Using f As New frmMain
