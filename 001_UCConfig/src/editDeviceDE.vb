@@ -135,7 +135,7 @@ proc_exit:
         If sender.name = "txtName" Then
             ' Writing Text raises this handler again; the second pass finds at most 255 characters
             ' and stores the same value.
-            txtName.Text = Strings.Left(txtName.Text, 255)
+            txtName.Text = Strings.Left(txtName.Text, MaxNameLen)
             Select Case UCase(GetBrandingText("PartnerId"))
                 Case "SAMSUNG", "4COM"
                 Case Else

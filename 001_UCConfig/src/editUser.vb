@@ -128,7 +128,7 @@ Public Class editUser
             cmbTenantId.Visible = True
         End If
 
-        If "3.0" <= "2.6" And InStr(Command, "-beta") = 0 Then
+        If Major <= "2.6" And InStr(Command, "-beta") = 0 Then
             Panel3.Width = Panel1.Width - Panel3.Left
             pnlImage.Visible = False
         End If

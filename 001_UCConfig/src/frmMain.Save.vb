@@ -70,7 +70,7 @@ Start:
         ' Location is taken from the area text even when no area item is selected.
         setValues.Value("Location", True) = Mid(siteArea.Text, 1, InStr(siteArea.Text & " ", " ") - 1)
         ' The name is cut to 255 characters.
-        setValues.Value("Name", True) = Mid(siteName.Text, 1, 255)
+        setValues.Value("Name", True) = Mid(siteName.Text, 1, MaxNameLen)
 
         If siteTenantId.SelectedItem IsNot Nothing Then
           setValues.Value("TenantId", True) = siteTenantId.SelectedItem.Id

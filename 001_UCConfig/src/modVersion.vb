@@ -5,12 +5,12 @@ Public Module modVersion
 
     Public Function GetVersion() As String
         ' With the current constants this yields 3.0.13.
-        Return "3.0." & Minor
+        Return Major & "." & Minor
     End Function
 
     Public Function GetVersionFull() As String
         ' With the current constants this yields 3.0.13.18239.
-        Return "3.0." & Minor & "." & Revision
+        Return Major & "." & Minor & "." & Revision
     End Function
 
 End Module
