@@ -52,7 +52,6 @@ Partial Public Class frmMain
             With xSec
                 .Dock = System.Windows.Forms.DockStyle.Top
                 .SubSection = True
-                .StartExpanded = True
                 .StartExpanded = GetBrandingInteger("CONFIGSECTIONSOPEN", 0)
                 .BackColor = NavPanel.BackColor
                 .ForeColor = GetBrandingColor("ConfigSectionTextColor", .ForeColor)
