@@ -185,6 +185,9 @@ Error_:
 		Dim xValue As String = pSetting.ToString
 
 		xValue = InputBox(pSetting.Name, QT("Enter new value for <1>", False, pSetting.Name, ""), xValue)
+		' An empty value, which is also what a cancelled InputBox returns, leaves the setting
+		' unchanged.
+		If Len(xValue) = 0 Then Exit Sub
 
 		pSetting.InnerText = xValue
 		tvwSettings.SelectedNode.Text = pSetting.Name & "=" & xValue

@@ -137,6 +137,11 @@ Public Class DeploymentActivityTests
         tvw.SelectedNode = Node("Volume=5")
         Reply("7")
         f.btnEdit.PerformClick()
+        ' Cancel in the value box leaves the setting as it was.
+        Answer = DialogResult.Cancel
+        tvw.SelectedNode = Node("Volume=7")
+        f.btnEdit.PerformClick()
+        Answer = DialogResult.OK
         tvw.SelectedNode = Node("Ring")
         Reply("Bell")
         f.btnRename.PerformClick()
