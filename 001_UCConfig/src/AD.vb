@@ -206,8 +206,9 @@ L0:
         xPacket = New dbPacket
         xUsers = xPacket.SubPacket("ADUsers", True)
 
-        adDirSearch = New System.DirectoryServices.DirectorySearcher("(&(objectclass=user)(objectcategory=person))", New String() {"cn", "givenname", "initials", "sn", "displayname", "msrtcsip-PrimaryUserAddress", "msrtcsip-line", "telephoneNumber", "description"})
+        adDirSearch = New System.DirectoryServices.DirectorySearcher("(&(objectclass=user)(objectcategory=person))", New String() {"cn", "givenname", "initials", "sn", "displayname", "msrtcsip-PrimaryUserAddress", "msrtcsip-line", "telephoneNumber", "description", "department"})
         adDirSearch.SearchRoot = New System.DirectoryServices.DirectoryEntry("LDAP://" & sServer, sUsername, sPassword)
+        adDirRes = Nothing
         adDirRes = adDirSearch.FindAll
 
         ' FindAll only leaves this Nothing after the handler has run. An error without a

@@ -52,8 +52,8 @@ Public Class ADCompareTests
         gfrmMain.adCompare.PerformClick()
         Assert.True(Pump(Function() gfrmMain.adCompare.Enabled, 20))
         ' John's and Mary's departments (their OUs) go to their devices; Mary's number and line go to the directory.
-        Dim sRows = String.Join(";", gfrmMain.grdAD.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value & "|" & r.Cells(2).Value & "|" & r.Cells(3).Value & "|" & r.Cells(4).Value)).OrderBy(Function(s) s))
-        Assert.Equal("John Smith|Department||Sales;Mary Jones|Department||Support;Mary Jones|OCS Tel||tel:3002;Mary Jones|Tel|3999|3002", sRows)
+        Dim Rows As Func(Of String) = Function() String.Join(";", gfrmMain.grdAD.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value & "|" & r.Cells(2).Value & "|" & r.Cells(3).Value & "|" & r.Cells(4).Value)).OrderBy(Function(s) s))
+        Assert.Equal("John Smith|Department||Sales;Mary Jones|Department||Support;Mary Jones|OCS Tel||tel:3002;Mary Jones|Tel|3999|3002", Rows())
         ' A click on the last row selects it alone: only that one is applied.
         gfrmMain.grdAD.CurrentCell = gfrmMain.grdAD.Rows(3).Cells(1)
         gfrmMain.tsAD.tsCustom1.PerformClick()
@@ -67,5 +67,20 @@ Public Class ADCompareTests
         Assert.Contains("telephoneNumber: 3002", sMary)
         Assert.Contains("msRTCSIP-Line: tel:3002", sMary)
         Assert.Empty(Dialogs)
+        ' A department set in the directory is proposed before the OU's name.
+        Using p As Process = Process.Start(New ProcessStartInfo("ldapmodify", "-x -H ldap://127.0.0.1:" & Port & "/ -D """ & Admin & """ -w secret") With {.UseShellExecute = False, .RedirectStandardInput = True})
+            p.StandardInput.Write("dn: cn=Mary Jones,ou=Support,dc=uc,dc=test" & vbLf & "changetype: modify" & vbLf & "add: department" & vbLf & "department: Helpdesk" & vbLf)
+            p.StandardInput.Close()
+            p.WaitForExit()
+        End Using
+        gfrmMain.adCompare.PerformClick()
+        Assert.True(Pump(Function() gfrmMain.adCompare.Enabled, 20))
+        Assert.Equal("Mary Jones|Department|Support|Helpdesk", Rows())
+        ' A search that fails (wrong password) is reported, and the last search's users are not shown again.
+        gfrmMain.ad2Password.Text = "wrong"
+        gfrmMain.adCompare.PerformClick()
+        Assert.True(Pump(Function() gfrmMain.adCompare.Enabled, 20))
+        Assert.Equal("", Rows())
+        Assert.Single(Dialogs)
     End Sub
 End Class
